@@ -40,18 +40,29 @@ display() {
   fi
 }
 
+web_stand_in() {
+  mono stubs/WebStandIn/bin/Debug/net48/WebStandIn.exe "$WEB_PORT" "$ROOT/stubs/WebStandIn/data" >/dev/null 2>&1 &
+  WEB_PID=$!
+  export http_proxy=http://127.0.0.1:$WEB_PORT/
+  sleep 1
+}
+
 case "${1:-test}" in
   test)
     install
     database taobaoke_test
     dotnet build tests/tests.vbproj -v q -nologo
+    dotnet build stubs/WebStandIn/WebStandIn.vbproj -v q -nologo
     display
+    web_stand_in
+    export BROWSER_LOG=$ROOT/tests/bin/browser.log
     packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
     status=0
     mono "$packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe" tests/bin/Debug/net48/tests.dll -noshadow -parallel none | tee /tmp/xunit.out || status=$?
     summary=$(grep -o 'Total: [0-9]*, Errors: [0-9]*, Failed: [0-9]*, Skipped: [0-9]*' /tmp/xunit.out | tail -1 | tr -dc '0-9 ')
     read -r total errors failed skipped <<<"$summary"
     echo "$((total - errors - failed - skipped)) passed, $((errors + failed)) failed, $skipped skipped"
+    kill "$WEB_PID"
     exit $status
     ;;
   start)
@@ -60,8 +71,8 @@ case "${1:-test}" in
     dotnet build src/part.vbproj -v q -nologo
     dotnet build stubs/WebStandIn/WebStandIn.vbproj -v q -nologo
     display
-    (mono stubs/WebStandIn/bin/Debug/net48/WebStandIn.exe "$WEB_PORT" "$ROOT/stubs/WebStandIn/data" >/tmp/webstandin.log 2>&1 &)
-    export http_proxy=http://127.0.0.1:$WEB_PORT/ BROWSER_LOG=${BROWSER_LOG:-$ROOT/browser.log}
+    web_stand_in
+    export BROWSER_LOG=${BROWSER_LOG:-$ROOT/browser.log}
     cd src/bin/Debug/net48 && exec mono part.exe
     ;;
 esac

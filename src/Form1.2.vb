@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports MySqlConnector
 
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
@@ -173,12 +173,12 @@ Partial Public Class Form1
     Private Sub SaveStatCode(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2程序设置_确定添加统计代码.Click
 
         Try
-            Dim conn As New OleDbConnection '连接数据库
+            Dim conn As New MySqlConnection '连接数据库
             conn.ConnectionString = DataAccess.DatabaseHelper.OleDbConnectionConString()
             conn.Open()
             ' The UPDATE has no WHERE clause, so every row of 最后的 receives the value; the table is
             ' used as a single settings record.
-            Dim cmd As New OleDbCommand("update 最后的 set 统计代码=@统计代码", conn)
+            Dim cmd As New MySqlCommand("update 最后的 set 统计代码=@统计代码", conn)
             ' OleDb binds parameters by position rather than by name, so the single placeholder
             ' takes this single value.
             cmd.Parameters.AddWithValue("@统计代码", TextBox1程序设置_统计代码.Text.Trim)
@@ -203,10 +203,10 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub SaveCustomPostHeader(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2程序设置_自定义博文头部.Click
         Try
-            Dim conn As New OleDbConnection '连接数据库
+            Dim conn As New MySqlConnection '连接数据库
             conn.ConnectionString = DataAccess.DatabaseHelper.OleDbConnectionConString()
             conn.Open()
-            Dim cmd As New OleDbCommand("update 最后的 set 博客的头部=@博客的头部", conn)
+            Dim cmd As New MySqlCommand("update 最后的 set 博客的头部=@博客的头部", conn)
             cmd.Parameters.AddWithValue("@博客的头部", TextBox1程序设置_自定义博文头部.Text.Trim)
             cmd.ExecuteNonQuery()
             conn.Close()
@@ -221,10 +221,10 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub SaveCustomPostFooter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3程序设置_自定义尾部.Click
         Try
-            Dim conn As New OleDbConnection '连接数据库
+            Dim conn As New MySqlConnection '连接数据库
             conn.ConnectionString = DataAccess.DatabaseHelper.OleDbConnectionConString()
             conn.Open()
-            Dim cmd As New OleDbCommand("update 最后的 set 博客的尾部=@博客的尾部", conn)
+            Dim cmd As New MySqlCommand("update 最后的 set 博客的尾部=@博客的尾部", conn)
             cmd.Parameters.AddWithValue("@博客的尾部", TextBox4程序设置_自定义尾部.Text.Trim)
             cmd.ExecuteNonQuery()
             conn.Close()

@@ -86,7 +86,7 @@ Partial Public Class Form1
                 ' only the last segment of c_linkurl, so a value ending in /abc.jpg deletes
                 ' StartupPath\abc.jpg. File.Delete does not throw when that file is absent.
                 DatabaseHelper.ExecuteSettingsSql("delete from 产品列表 where id=" & DataGridView1程序设置_产品管理.CurrentRow.Cells("id").Value.ToString)
-                File.Delete(Application.StartupPath & "\" & Path.GetFileName(DataGridView1程序设置_产品管理.CurrentRow.Cells("c_linkurl").Value.ToString))
+                File.Delete(Application.StartupPath & "\goodsimg\" & Path.GetFileName(DataGridView1程序设置_产品管理.CurrentRow.Cells("c_linkurl").Value.ToString))
 
 
                 SettingsLoader.LoadProducts()
@@ -463,7 +463,7 @@ Partial Public Class Form1
                 ' The history record is deleted through ExecuteSql, not ExecuteSettingsSql as the
                 ' products are. The grid row is then removed in place without a reload, so the
                 ' tree and the total count are not refreshed here.
-                DatabaseHelper.ExecuteSql("delete from 文章列表 where id=" & DataGridView1历史记录_博文列表.CurrentRow.Cells("id").Value.ToString)
+                DatabaseHelper.ExecuteSql("delete from DW_历史记录 where id=" & DataGridView1历史记录_博文列表.CurrentRow.Cells("id").Value.ToString)
 
                 DataGridView1历史记录_博文列表.Rows.RemoveAt(DataGridView1历史记录_博文列表.CurrentCell.RowIndex)
 
@@ -504,11 +504,11 @@ Partial Public Class Form1
 
                 Next
 
-                DatabaseHelper.ExecuteSql("delete from 文章列表 where 标题 in('" & 所有标题 & "')")
+                DatabaseHelper.ExecuteSql("delete from DW_历史记录 where 融合id in(select id from DW_博主 where 标题 in('" & 所有标题 & "'))")
                 ' After the delete, the total is recounted, the group tree is rebuilt, and page 1
                 ' of the selected group is loaded. This is needed because the rows of the current
                 ' page no longer exist.
-                AppHelpers.TotalPostCount = DatabaseHelper.ExecuteScalar("select count(id) from 文章列表")
+                AppHelpers.TotalPostCount = DatabaseHelper.ExecuteScalar("select count(id) from DW_历史记录")
                 BlogHelper.FillTree(TreeView1历史记录_分组)
                 HistoryPagingHelper.LoadHistoryPage(AppHelpers.SelectedGroupId, 1)
 

@@ -143,7 +143,7 @@ Partial Public Class Form1
 #Region "帐号与分组"
     Private Sub Button2帐号注册_开始注册_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2帐号注册_开始注册.Click
         Try
-            打开外部浏览器(Configuration.ConfigurationManager.AppSettings("新浪注册地址"))
+            打开外部浏览器(AppHelpers.设置("新浪注册地址"))
         Catch ex As Exception
             AppHelpers.msgbox(ex.Message)
         End Try
@@ -287,7 +287,7 @@ Partial Public Class Form1
 
     Private Sub 建议反馈ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 建议反馈ToolStripMenuItem.Click
         Try
-            打开外部浏览器(Configuration.ConfigurationManager.AppSettings("建议反馈地址"))
+            打开外部浏览器(AppHelpers.设置("建议反馈地址"))
         Catch ex As Exception
             AppHelpers.msgbox(ex.Message)
         End Try

@@ -19,7 +19,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Cookie set that GetModel and GetModel2 add to each new container before fetching a page.
     ''' </summary>
-    Private _cookies As CookieCollection
+    Private _cookies As New CookieCollection
     ''' <summary>
     ''' Set by SendLogin测试 only when login succeeds, from the cookies of the second response.
     ''' </summary>
@@ -102,7 +102,7 @@ Partial Public Class Form1
                 If str66.IndexOf("地址不存在") > 0 Then
 
 
-                    Me._loginCookies = res6.Cookies
+                    Me._cookies = res6.Cookies
 
                     SendLogin测试 = True
                 Else

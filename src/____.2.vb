@@ -46,7 +46,7 @@ Public Class 添加产品
             If 修改 = False Then
                 ' Each value has single quotes doubled so it stays inside its SQL string literal;
                 ' if 执行 returns False, nothing is shown and the fields are kept.
-                If DataAccess.DatabaseHelper.执行("insert into 产品(名称,单价,优惠,图片,购买地址) values('" + Me.TextBox1产品名称.Text.Trim.Replace("'", "''") + "','" + Me.TextBox2单价.Text.Trim.Replace("'", "''") + "','" + Me.TextBox3优惠单价.Text.Trim.Replace("'", "''") + "','" + Me.TextBox4产品图片地址.Text.Trim.Replace("'", "''") + "','" + Me.TextBox1产品购买地址.Text.Trim.Replace("'", "''") + "')") Then
+                If DataAccess.DatabaseHelper.执行("insert into 产品列表(名称,单价,优惠,图片,购买地址) values('" + Me.TextBox1产品名称.Text.Trim.Replace("'", "''") + "','" + Me.TextBox2单价.Text.Trim.Replace("'", "''") + "','" + Me.TextBox3优惠单价.Text.Trim.Replace("'", "''") + "','" + Me.TextBox4产品图片地址.Text.Trim.Replace("'", "''") + "','" + Me.TextBox1产品购买地址.Text.Trim.Replace("'", "''") + "')") Then
                     MsgBox("产品添加成功！")
                     ' After an insert the form stays open and is cleared for the next product.
                     Me.TextBox1产品名称.Text = ""
@@ -57,7 +57,7 @@ Public Class 添加产品
                     Me.TextBox1产品名称.Focus()
                 End If
             Else
-                If DataAccess.DatabaseHelper.执行("update 产品 set 名称='" + Me.TextBox1产品名称.Text.Trim.Replace("'", "''") + "',单价='" + Me.TextBox2单价.Text.Trim.Replace("'", "''") + "',优惠='" + Me.TextBox3优惠单价.Text.Trim.Replace("'", "''") + "',图片='" + Me.TextBox4产品图片地址.Text.Trim.Replace("'", "''") + "',购买地址='" + Me.TextBox1产品购买地址.Text.Trim.Replace("'", "''") + "' where id=" & Val(Me.产品id)) Then
+                If DataAccess.DatabaseHelper.执行("update 产品列表 set 名称='" + Me.TextBox1产品名称.Text.Trim.Replace("'", "''") + "',单价='" + Me.TextBox2单价.Text.Trim.Replace("'", "''") + "',优惠='" + Me.TextBox3优惠单价.Text.Trim.Replace("'", "''") + "',图片='" + Me.TextBox4产品图片地址.Text.Trim.Replace("'", "''") + "',购买地址='" + Me.TextBox1产品购买地址.Text.Trim.Replace("'", "''") + "' where id=" & Val(Me.产品id)) Then
                     ' An edit closes the form once the update succeeds.
                     Me.Close()
                 End If
@@ -89,7 +89,7 @@ Public Class 添加产品
             If Me.修改 = True And Me.产品id <> "" Then
                 ' Rows(0) expects a matching row; if none exists, the exception is caught and the
                 ' fields stay blank.
-                Dim dt1 As DataTable = DataAccess.DatabaseHelper.提取("select * from 产品 where id=" & Val(Me.产品id))
+                Dim dt1 As DataTable = DataAccess.DatabaseHelper.提取("select * from 产品列表 where id=" & Val(Me.产品id))
                 Me.TextBox1产品名称.Text = dt1.Rows(0).Item("名称")
                 Me.TextBox2单价.Text = dt1.Rows(0).Item("单价")
                 Me.TextBox3优惠单价.Text = dt1.Rows(0).Item("优惠")

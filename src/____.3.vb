@@ -56,10 +56,10 @@ Public Class 添加博文
                 ' The body goes into postinfo under the id returned by ExecuteSql, which links it
                 ' to the new postlist row. OLE DB binds parameters by position, so the
                 ' AddWithValue calls must follow the order of the placeholders.
-                Dim myoleconn As New System.Data.OleDb.OleDbConnection '新建连接
+                Dim myoleconn As New MySqlConnector.MySqlConnection '新建连接
                 myoleconn.ConnectionString = DatabaseHelper.DBConstr() '连接字符串
                 myoleconn.Open() '打开连接
-                Dim myoledbcmd As New System.Data.OleDb.OleDbCommand("insert into postinfo(infoid,neirong) values(@infoid,@neirong)", myoleconn)
+                Dim myoledbcmd As New MySqlConnector.MySqlCommand("insert into postinfo(infoid,neirong) values(@infoid,@neirong)", myoleconn)
                 myoledbcmd.Parameters.AddWithValue("@infoid", infoid) '博文id
                 ' Only the markup between <body> and </body> of the editor's document is stored,
                 ' not the whole page.
@@ -82,10 +82,10 @@ Public Class 添加博文
                 ' both tables must share that id.
                 Dim AddArclistSql As String = ("update postlist set biaoqian='" & CType(ComboBox1分类.SelectedItem, AppHelpers.CategoryItem).ZhuanhuanLeimuID() & "',biaoti='" & TextBox1标题.Text.Trim().Replace("'", "''") & "',tag='" & TextBox2tag.Text.Trim().Replace("'", "''") & "',diaoyongguanjianzi='" & TextBox1调用关键字.Text.Trim().Replace("'", "''") & "' where postid=" & 博文id)
                 DatabaseHelper.ExecuteSql(AddArclistSql) '执行sql语句
-                Dim myoleconn As New System.Data.OleDb.OleDbConnection '新建连接
+                Dim myoleconn As New MySqlConnector.MySqlConnection '新建连接
                 myoleconn.ConnectionString = DatabaseHelper.DBConstr() '连接字符串
                 myoleconn.Open() '打开连接
-                Dim myoledbcmd As New System.Data.OleDb.OleDbCommand("update postinfo set neirong=@neirong where infoid=" & 博文id, myoleconn)
+                Dim myoledbcmd As New MySqlConnector.MySqlCommand("update postinfo set neirong=@neirong where infoid=" & 博文id, myoleconn)
                 myoledbcmd.Parameters.AddWithValue("@neirong", AppHelpers.Return_InnerContent(HtmlEditor1.HTML, "<body>", "</body>", 2)) '内容
                 myoledbcmd.ExecuteNonQuery() '执行
                 myoleconn.Close() '关闭连接

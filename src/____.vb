@@ -23,7 +23,7 @@ Public Class 分类管理
             Dim i分类id As Int32 = DataGridView1.Rows(i).Cells(0).Value.ToString
             If i分类id > 0 Then
                 ' One count query runs per row, so 10 categories cost 10 extra queries.
-                Dim dtb As DataTable = DatabaseHelper.查询数据库信息("select count(*) as 文章数量 from 新浪博客 where 分类id=" & i分类id)
+                Dim dtb As DataTable = DatabaseHelper.查询数据库信息("select count(*) as 文章数量 from 帐号信息表 where 分类id=" & i分类id)
                 If dtb.Rows.Count > 0 Then
                     ' The count of 新浪博客 rows is written into cell index 2.
                     DataGridView1.Rows(i).Cells(2).Value = dtb.Rows(0).Item("文章数量").ToString
@@ -89,14 +89,14 @@ Public Class 分类管理
             ' The deletes run only on Yes; the id enters the SQL text as an integer.
             If MsgBox("删除将附带删除此分类下的所有帐号，以及帐号下的所有文章！" & vbNewLine & "确定要删除么？", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "警告") = MsgBoxResult.Yes Then
                 DatabaseHelper.操作数据库("delete from 分类 where 分类id=" & i分类id)
-                DatabaseHelper.操作数据库("delete from 帐号 where 分类id=" & i分类id)
-                Dim dtb As DataTable = DatabaseHelper.查询数据库信息("select * from 帐号 where 分类id=" & i分类id)
+                DatabaseHelper.操作数据库("delete from 帐号信息表 where 分类id=" & i分类id)
+                Dim dtb As DataTable = DatabaseHelper.查询数据库信息("select * from 帐号信息表 where 分类id=" & i分类id)
                 If dtb.Rows.Count > 0 Then
                     For Each drr As DataRow In dtb.Rows
                         ' Each account's 帐号 value is joined into the SQL without quotes.
-                        DatabaseHelper.操作数据库("delete from 新浪博客 where 帐号=" & drr("帐号").ToString)
+                        DatabaseHelper.操作数据库("delete from 帐号信息表 where 帐号名称='" & drr("帐号名称").ToString & "'")
                     Next
-                    DatabaseHelper.操作数据库("delete from 帐号 where 分类id=" & i分类id)
+                    DatabaseHelper.操作数据库("delete from 帐号信息表 where 分类id=" & i分类id)
                 End If
                 读取分类()
             End If
@@ -115,7 +115,7 @@ Public Class 分类管理
             f.分类id = DataGridView1.CurrentRow.Cells(0).Value.ToString
             ' The 帐号管理 form gets the id and its account query before ShowDialog, so its rows are
             ' loaded when it appears.
-            f.读取帐号("select 帐号.* from 分类,帐号,新浪博客 where 帐号.分类id=分类.分类id and 帐号.分类id=" & DataGridView1.CurrentRow.Cells(0).Value.ToString & "  group by 帐号.帐号信息 ")
+            f.读取帐号("select 帐号信息表.* from 分类,帐号信息表 where 帐号信息表.分类id=分类.分类id and 帐号信息表.分类id=" & DataGridView1.CurrentRow.Cells(0).Value.ToString & "  group by 帐号信息表.帐号名称 ")
             f.ShowDialog()
         Catch ex As Exception
 

@@ -80,7 +80,7 @@ Public Class 发布博文_添加修改分类
                 Else
                     ' Edit mode leaves out the row being edited, so saving with an unchanged name
                     ' is allowed.
-                    Dim 分类_dt As DataTable = DataAccess.DatabaseHelper.Query("select * from  分类  where 分类名称='" & Me.TextBox1.Text.Trim().Replace("'", "''") & "' and id<>" & Me.分类id)
+                    Dim 分类_dt As DataTable = DataAccess.DatabaseHelper.Query("select * from  分类  where 分类名称='" & Me.TextBox1.Text.Trim().Replace("'", "''") & "' and 分类id<>" & Me.分类id)
                     If 分类_dt.Rows.Count > 0 Then
                         AppSettings.AppHelpers.ToolTip1.IsBalloon = True
                         AppSettings.AppHelpers.ToolTip1.SetToolTip(Me.TextBox1, "修改值重复！请重新填写分类名称")
@@ -88,7 +88,7 @@ Public Class 发布博文_添加修改分类
                         Me.TextBox1.Focus()
                     Else
                         '修改分类
-                        DataAccess.DatabaseHelper.Nonquery("update 分类 set 分类名称='" & Me.TextBox1.Text.Trim().Replace("'", "''") & "' , 所属id='" & CType(Me.ComboBox1所属分类.SelectedItem, AppSettings.AppHelpers.CategoryItem).Value & "' where id=" & Me.分类id)
+                        DataAccess.DatabaseHelper.Nonquery("update 分类 set 分类名称='" & Me.TextBox1.Text.Trim().Replace("'", "''") & "' , 所属id='" & CType(Me.ComboBox1所属分类.SelectedItem, AppSettings.AppHelpers.CategoryItem).Value & "' where 分类id=" & Me.分类id)
                         AppSettings.AppHelpers.ToolTip1.IsBalloon = True
                         AppSettings.AppHelpers.ToolTip1.SetToolTip(Me.TextBox1, "修改分类成功")
                         AppSettings.AppHelpers.ToolTip1.Show("修改分类成功", Me.TextBox1, 1000)
@@ -115,7 +115,7 @@ Public Class 发布博文_添加修改分类
             Dim dr As DataRow()
             ' The whole table is read once and the tree is built in memory with DataTable.Select,
             ' so only one query is needed however deep the tree goes.
-            Dim dt As DataTable = DataAccess.DatabaseHelper.Query("select id,分类名称,所属id from 分类")
+            Dim dt As DataTable = DataAccess.DatabaseHelper.Query("select 分类id as id,分类名称,所属id from 分类")
             dr = dt.Select("所属id=0")
             Dim ii As Integer
             For ii = 0 To dr.Length - 1
@@ -129,7 +129,7 @@ Public Class 发布博文_添加修改分类
                 '修改？
                 If 是否修改 Then
                     '1标识修改
-                    Dim 分类id_dt As DataTable = DataAccess.DatabaseHelper.Query("select * from 分类 where id=" & Me.分类id)
+                    Dim 分类id_dt As DataTable = DataAccess.DatabaseHelper.Query("select * from 分类 where 分类id=" & Me.分类id)
                     ' Selects the entry whose value matches the stored 所属id; a row whose parent id
                     ' is 0 matches the root entry.
                     If 分类id_dt.Rows.Count > 0 Then

@@ -14,6 +14,7 @@ Public Module Ui
     Public ReadOnly 回答 As New Queue(Of DialogResult)
     ''' <summary>What to do with the next dialog of each type; it is closed afterwards if still open.</summary>
     Public ReadOnly 对话框 As New Dictionary(Of Type, Action(Of Form))
+    Private 对话框错误 As Exception
 
     Sub New()
         Dim t As New Thread(AddressOf 循环)
@@ -39,8 +40,15 @@ Public Module Ui
             ElseIf f.Modal AndAlso 对话框.ContainsKey(f.GetType()) Then
                 Dim 动作 As Action(Of Form) = 对话框(f.GetType())
                 对话框.Remove(f.GetType())
-                动作(f)
-                If Not f.IsDisposed AndAlso f.Visible Then f.Close()
+                ' Run from the message queue, so this timer ticks again for the boxes it opens.
+                f.BeginInvoke(Sub()
+                                  Try
+                                      动作(f)
+                                  Catch ex As Exception
+                                      对话框错误 = ex
+                                  End Try
+                                  If Not f.IsDisposed AndAlso f.Visible Then f.Close()
+                              End Sub)
             End If
         Next
     End Sub
@@ -52,7 +60,9 @@ Public Module Ui
             队列.Add(Sub()
                          Try
                              消息.Clear()
+                             对话框错误 = Nothing
                              action()
+                             If 对话框错误 IsNot Nothing Then Throw 对话框错误
                          Catch ex As Exception
                              错误 = ex
                          End Try

@@ -50,6 +50,12 @@ Module AppHelpers
     Public ToolTip1 As New ToolTip
 
     ''' <summary>
+    ''' The appSettings of App.config, read once: under Mono a later web request can leave them
+    ''' unreadable.
+    ''' </summary>
+    Public ReadOnly 设置 As Specialized.NameValueCollection = Configuration.ConfigurationManager.AppSettings
+
+    ''' <summary>
     ''' Fills the combo with the 分类 rows and selects the one whose id is given, else the first.
     ''' </summary>
     Public Sub LoadCategories(ByVal combo As ComboBox, ByVal 选中id As Integer)
@@ -115,7 +121,7 @@ Module AppHelpers
     ''' The external browser's path, from App.config.
     ''' </summary>
     Public Function 浏览器位置bind() As String
-        Return Configuration.ConfigurationManager.AppSettings("浏览器位置")
+        Return 设置("浏览器位置")
     End Function
 
     ''' <summary>

@@ -14,19 +14,19 @@ Module HistoryPagingHelper
 
         ' A zero or negative ID adds no record filter.
         If 历史记录ID > 0 Then
-            条件 += " and A.id=" & 历史记录ID
+            条件 += " and A.分类id=" & 历史记录ID
         End If
 
         If 页码 <= 1 Then
-
+            条件 += " order by A.id desc"
         Else
-            条件 += " and id not in(select top " & (AppSettings.AppHelpers.页码单位 * (页码 - 1)) & " id from DW_历史记录 order by 融合id desc) order by A.id desc" '这是分页
+            条件 += " and A.id not in(select id from (select A.id from DW_历史记录 A where 1=1" & 条件 & " order by A.id desc limit " & (AppSettings.AppHelpers.页码单位 * (页码 - 1)) & ") T) order by A.id desc" '这是分页
         End If
 
         ' Shows the PostLastPage value from before this call's recount.
         Form1.Label5历史记录_分页_分页统计.Text = "第" + CStr(页码) + "页" + "/共" & AppSettings.AppHelpers.PostLastPage & "页"
 
-        Dim 语句 As String = "select top " & AppSettings.AppHelpers.页码单位 & " A.*,B.标题,B.tag from DW_历史记录 A join DW_博主 B on A.融合id=B.id where 1=1 " + 条件 + ""
+        Dim 语句 As String = "select A.*,B.标题,B.tag from DW_历史记录 A join DW_博主 B on A.融合id=B.id where 1=1 " + 条件 + " limit " & AppSettings.AppHelpers.页码单位
 
 
         Dim SQL读取 As DataTable
@@ -55,7 +55,7 @@ Module HistoryPagingHelper
 
             Dim SQL条数 As DataTable
 
-            SQL条数 = DataAccess.DatabaseHelper.GetDataTable("select * from DW_历史记录 where 1=1 " & 条件)
+            SQL条数 = DataAccess.DatabaseHelper.GetDataTable("select * from DW_历史记录 A where 1=1 " & 条件)
 
             If SQL条数.Rows.Count > 0 Then
                 ' Rounds up: 40 rows with a unit of 20 gives 2 pages, and 45 rows gives 45\20+1 =

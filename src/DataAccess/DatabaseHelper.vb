@@ -7,8 +7,13 @@ Namespace Global.DataAccess
 ''' </summary>
 Module DatabaseHelper
 
+    ''' <summary>
+    ''' Read from App.config once: under Mono a later web request can leave the settings unreadable.
+    ''' </summary>
+    Private ReadOnly 连接字符串 As String = Configuration.ConfigurationManager.ConnectionStrings("blog").ConnectionString
+
     Public Function OleDbConnectionConString() As String
-        Return Configuration.ConfigurationManager.ConnectionStrings("blog").ConnectionString
+        Return 连接字符串
     End Function
 
     Public Function DBConstr() As String
