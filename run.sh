@@ -58,11 +58,13 @@ case "${1:-test}" in
     export BROWSER_LOG=$ROOT/tests/bin/browser.log
     packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
     status=0
-    mono "$packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe" tests/bin/Debug/net48/tests.dll -noshadow -parallel none | tee /tmp/xunit.out || status=$?
+    # The runner sits beside the tests, so the program's files go to the tests' own folder.
+    cp "$packages/xunit.runner.console/2.9.3/tools/net472/"* tests/bin/Debug/net48/
+    mono tests/bin/Debug/net48/xunit.console.exe tests/bin/Debug/net48/tests.dll -noshadow -parallel none | tee /tmp/xunit.out || status=$?
     summary=$(grep -o 'Total: [0-9]*, Errors: [0-9]*, Failed: [0-9]*, Skipped: [0-9]*' /tmp/xunit.out | tail -1 | tr -dc '0-9 ')
     read -r total errors failed skipped <<<"$summary"
     echo "$((total - errors - failed - skipped)) passed, $((errors + failed)) failed, $skipped skipped"
-    kill "$WEB_PID"
+    kill "$WEB_PID" 2>/dev/null || true
     exit $status
     ;;
   start)

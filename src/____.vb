@@ -10,12 +10,12 @@ Public Class 分类管理
         ' Unbinding first makes the new table replace the old rows instead of merging with them.
         DataGridView1.DataSource = Nothing
         Dim dt As DataTable = DatabaseHelper.查询数据库信息("SELECT 分类.* from 分类 Order by 分类id ASC")
-        DataGridView1.DataSource = dt
         ' AutoGenerateColumns is off, so only these three designer columns bind by name; the two
         ' count columns stay unbound and are filled row by row below.
         Column1分类id.DataPropertyName = "分类id"
         Column1分类名称.DataPropertyName = "分类名称"
         Column1创建时间.DataPropertyName = "创建时间"
+        DataGridView1.DataSource = dt
         For i As Integer = 0 To DataGridView1.Rows.Count - 1
             ' Cell 0 holds 分类id and the text is converted implicitly to an integer, so a
             ' non-numeric value throws and the caller's empty Catch ends the refresh; ids of zero

@@ -14,6 +14,8 @@ Public Module Ui
     Public ReadOnly 回答 As New Queue(Of DialogResult)
     ''' <summary>What to do with the next dialog of each type; it is closed afterwards if still open.</summary>
     Public ReadOnly 对话框 As New Dictionary(Of Type, Action(Of Form))
+    ''' <summary>Texts typed into the next InputBoxes, which are then confirmed.</summary>
+    Public ReadOnly 输入 As New Queue(Of String)
     Private 对话框错误 As Exception
 
     Sub New()
@@ -37,6 +39,9 @@ Public Module Ui
             If f.GetType().Name = "MessageBoxForm" Then
                 消息.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
                 f.DialogResult = If(回答.Count > 0, 回答.Dequeue(), DialogResult.OK)
+            ElseIf f.Modal AndAlso f.GetType() Is GetType(Form) AndAlso 输入.Count > 0 Then
+                f.Controls.OfType(Of TextBox)().First().Text = 输入.Dequeue()
+                CType(f.AcceptButton, Button).PerformClick()
             ElseIf f.Modal AndAlso 对话框.ContainsKey(f.GetType()) Then
                 Dim 动作 As Action(Of Form) = 对话框(f.GetType())
                 对话框.Remove(f.GetType())
@@ -88,6 +93,19 @@ Public Module Ui
             Thread.Sleep(10)
         End While
     End Sub
+
+    ''' <summary>The addresses the browser stand-in was given since the log was last emptied.</summary>
+    Public Function 浏览器地址() As String()
+        Dim 文件 As String = Environment.GetEnvironmentVariable("BROWSER_LOG")
+        For i As Integer = 1 To 50
+            If File.Exists(文件) Then Exit For
+            等待(100)
+        Next
+        等待(200)
+        Dim 地址 As String() = File.ReadAllLines(文件)
+        File.Delete(文件)
+        Return 地址
+    End Function
 
     ''' <summary>Calls a private handler of a form as its event would.</summary>
     Public Sub 触发(ByVal 窗体 As Object, ByVal 处理程序 As String, Optional ByVal e As EventArgs = Nothing)
