@@ -80,6 +80,7 @@ Partial Public Class Form1
                 ' clamp against PostLastPage, so they cannot move past page 1 until that value is
                 ' raised.
                 AppSettings.AppHelpers.PostLastPage = 1
+                AppSettings.AppHelpers.PostPage = 1
                 ' The chosen group is stored in shared state because the four history paging
                 ' buttons reload using SelectedGroupId rather than reading the tree again.
                 AppSettings.AppHelpers.SelectedGroupId = CInt(TreeView1历史记录_分组.SelectedNode.Tag)

@@ -466,6 +466,8 @@ Partial Public Class Form1
                 DatabaseHelper.ExecuteSql("delete from DW_历史记录 where id=" & DataGridView1历史记录_博文列表.CurrentRow.Cells("id").Value.ToString)
 
                 DataGridView1历史记录_博文列表.Rows.RemoveAt(DataGridView1历史记录_博文列表.CurrentCell.RowIndex)
+                ' Under Mono the bound grid takes the wrong row off the screen, so the page is read again.
+                HistoryPagingHelper.LoadHistoryPage(AppHelpers.SelectedGroupId, AppHelpers.PostPage)
 
             Else
                 MsgBox("无数据")

@@ -75,7 +75,7 @@ Public Class AccountTests
                    Ui.回答.Enqueue(DialogResult.Yes)
                    f.删除全部帐号ToolStripMenuItem.PerformClick()
                    Assert.Equal("blogger03", Db.值("select group_concat(帐号名称) from 帐号信息表"))
-                   f.PictureBox1帐号注册_帐号问号.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.PictureBox1帐号注册_帐号问号, {EventArgs.Empty})
+                   Ui.单击(f.PictureBox1帐号注册_帐号问号)
                    Assert.Contains("手工添加帐号", Ui.消息.Last())
                End Sub)
     End Sub

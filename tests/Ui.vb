@@ -107,6 +107,11 @@ Public Module Ui
         Return 地址
     End Function
 
+    ''' <summary>Clicks a control that has no PerformClick, as a user's click does.</summary>
+    Public Sub 单击(ByVal 控件 As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(控件, {EventArgs.Empty})
+    End Sub
+
     ''' <summary>Calls a private handler of a form as its event would.</summary>
     Public Sub 触发(ByVal 窗体 As Object, ByVal 处理程序 As String, Optional ByVal e As EventArgs = Nothing)
         窗体.GetType().GetMethod(处理程序, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(窗体, New Object() {Nothing, If(e, EventArgs.Empty)})
