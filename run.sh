@@ -13,6 +13,7 @@ install() {
   command -v mono >/dev/null || need+=(mono-complete)
   command -v mariadbd >/dev/null || command -v mysqld >/dev/null || need+=(mariadb-server)
   command -v Xvfb >/dev/null || need+=(xvfb)
+  command -v openbox >/dev/null || need+=(openbox)
   [ -e /usr/share/fonts/truetype/wqy/wqy-zenhei.ttc ] || need+=(fonts-wqy-zenhei)
   if [ ${#need[@]} -gt 0 ]; then
     apt-get update -qq
@@ -37,6 +38,9 @@ display() {
     export DISPLAY=:${DISPLAY_NUMBER:-77}
     (Xvfb "$DISPLAY" -screen 0 1280x800x24 >/dev/null 2>&1 &)
     sleep 2
+    # A window manager, for the title bar and minimizing.
+    (openbox >/dev/null 2>&1 &)
+    sleep 1
   fi
 }
 
@@ -59,7 +63,7 @@ case "${1:-test}" in
     packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
     status=0
     # The runner sits beside the tests, so the program's files go to the tests' own folder.
-    cp "$packages/xunit.runner.console/2.9.3/tools/net472/"* tests/bin/Debug/net48/
+    cp "$packages/xunit.runner.console/2.9.3/tools/net472/"xunit.* tests/bin/Debug/net48/
     mono tests/bin/Debug/net48/xunit.console.exe tests/bin/Debug/net48/tests.dll -noshadow -parallel none | tee /tmp/xunit.out || status=$?
     summary=$(grep -o 'Total: [0-9]*, Errors: [0-9]*, Failed: [0-9]*, Skipped: [0-9]*' /tmp/xunit.out | tail -1 | tr -dc '0-9 ')
     read -r total errors failed skipped <<<"$summary"

@@ -1,11 +1,17 @@
 ''' <summary>Issue 4: the 程序设置 tab.</summary>
 Public Class SettingsTests
 
+    Private Shared Function 设置窗口() As Form1
+        Db.清空()
+        Dim f As Form1 = Ui.主窗口()
+        f.TabControl1.SelectedTab = f.TabPage1程序设置
+        Return f
+    End Function
+
     <Fact>
     Public Sub StatsCodeHeaderFooterAndPictureAddressAreSavedAndComeBack()
         Ui.Run(Sub()
-                   Db.清空()
-                   Dim f As Form1 = Ui.主窗口()
+                   Dim f As Form1 = 设置窗口()
                    f.TextBox1程序设置_统计代码.Text = " 统计二 "
                    f.Button2程序设置_确定添加统计代码.PerformClick()
                    f.TextBox1程序设置_自定义博文头部.Text = "头部二"
@@ -34,8 +40,7 @@ Public Class SettingsTests
     <Fact>
     Public Sub LinkKeywordsAreAddedEditedAndDeletedFromTheirMenu()
         Ui.Run(Sub()
-                   Db.清空()
-                   Dim f As Form1 = Ui.主窗口()
+                   Dim f As Form1 = 设置窗口()
                    BlogToolUi.SettingsLoader.LoadConnectionKeywords()
                    Dim 仍开着 As Boolean = False
                    Ui.对话框(GetType(连接关键字)) = Sub(d)
@@ -81,8 +86,7 @@ Public Class SettingsTests
     <Fact>
     Public Sub KeywordsAreAddedWithEnterLoggedEditedAndDeleted()
         Ui.Run(Sub()
-                   Db.清空()
-                   Dim f As Form1 = Ui.主窗口()
+                   Dim f As Form1 = 设置窗口()
                    Ui.对话框(GetType(关键字)) = Sub(d)
                                                  Dim k As 关键字 = d
                                                  k.Button1确定保存.PerformClick()
@@ -122,9 +126,8 @@ Public Class SettingsTests
     <Fact>
     Public Sub KeywordGrabSavesTheNewSuggestionsOfASeedWord()
         Ui.Run(Sub()
-                   Db.清空()
+                   Dim f As Form1 = 设置窗口()
                    DataAccess.DatabaseHelper.ExecuteSql("insert into 关键字(名称) values('连衣裙')")
-                   Dim f As Form1 = Ui.主窗口()
                    Ui.对话框(GetType(从搜索引擎抓取关键字)) = Sub(d)
                                                           Dim k As 从搜索引擎抓取关键字 = d
                                                           k.Button1抓取.PerformClick()
@@ -140,8 +143,7 @@ Public Class SettingsTests
     <Fact>
     Public Sub ProductsAreAddedEditedResetDeletedAndCleared()
         Ui.Run(Sub()
-                   Db.清空()
-                   Dim f As Form1 = Ui.主窗口()
+                   Dim f As Form1 = 设置窗口()
                    Ui.对话框(GetType(添加产品)) = Sub(d)
                                                   Dim p As 添加产品 = d
                                                   p.Button1确定添加.PerformClick()
@@ -200,8 +202,7 @@ Public Class SettingsTests
     <Fact>
     Public Sub TaobaoImportStoresTheMatchingProductsAndTheirPictures()
         Ui.Run(Sub()
-                   Db.清空()
-                   Dim f As Form1 = Ui.主窗口()
+                   Dim f As Form1 = 设置窗口()
                    Ui.对话框(GetType(从淘宝导入)) = Sub(d)
                                                    Dim t As 从淘宝导入 = d
                                                    t.Button1导入.PerformClick()
