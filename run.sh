@@ -36,7 +36,7 @@ database() {
 display() {
   if [ -z "${DISPLAY:-}" ]; then
     export DISPLAY=:${DISPLAY_NUMBER:-77}
-    (Xvfb "$DISPLAY" -screen 0 1280x800x24 >/dev/null 2>&1 &)
+    (Xvfb "$DISPLAY" -screen 0 1280x1024x24 >/dev/null 2>&1 &)
     sleep 2
     # A window manager, for the title bar and minimizing.
     (openbox >/dev/null 2>&1 &)

@@ -414,6 +414,7 @@ Partial Class Form1
         '
         Me.DataGridView1程序配置_连接关键字.Dock = System.Windows.Forms.DockStyle.Fill
         Me.DataGridView1程序配置_连接关键字.AllowUserToAddRows = False
+        Me.DataGridView1程序配置_连接关键字.ReadOnly = True
         Me.DataGridView1程序配置_连接关键字.BackgroundColor = System.Drawing.SystemColors.Window
         Me.DataGridView1程序配置_连接关键字.ContextMenuStrip = Me.ContextMenuStrip1程序设置_连接关键字
         Me.DataGridView1程序配置_连接关键字.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column1程序设置_连接关键字_序号, Me.Column1程序设置_连接关键字_使用次数, Me.Column1程序设置_连接关键字_关键字, Me.Column1程序设置_连接关键字_地址, Me.Column1程序设置_连接关键字_id})
@@ -431,6 +432,7 @@ Partial Class Form1
         '
         Me.DataGridView1程序设置_关键字.Dock = System.Windows.Forms.DockStyle.Fill
         Me.DataGridView1程序设置_关键字.AllowUserToAddRows = False
+        Me.DataGridView1程序设置_关键字.ReadOnly = True
         Me.DataGridView1程序设置_关键字.BackgroundColor = System.Drawing.SystemColors.Window
         Me.DataGridView1程序设置_关键字.ContextMenuStrip = Me.ContextMenuStrip1程序设置_关键字
         Me.DataGridView1程序设置_关键字.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column1程序设置_关键字_序号, Me.Column1程序设置_关键字_使用次数, Me.Column1程序设置_关键字_关键字, Me.Column1程序设置_关键字_id})
@@ -467,6 +469,7 @@ Partial Class Form1
         '
         Me.DataGridView1程序设置_产品管理.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.DataGridView1程序设置_产品管理.AllowUserToAddRows = False
+        Me.DataGridView1程序设置_产品管理.ReadOnly = True
         Me.DataGridView1程序设置_产品管理.BackgroundColor = System.Drawing.SystemColors.Window
         Me.DataGridView1程序设置_产品管理.ContextMenuStrip = Me.ContextMenuStrip1程序设置_产品管理
         Me.DataGridView1程序设置_产品管理.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column1程序设置_产品管理_序号, Me.Column1程序设置_产品管理_名称, Me.Column1程序设置_产品管理_使用次数, Me.Column1程序设置_产品管理_购买地址, Me.Column1程序设置_产品管理_id, Me.Column1程序设置_产品管理_图片地址})
@@ -552,6 +555,7 @@ Partial Class Form1
         '
         Me.DataGridView2帐号.Dock = System.Windows.Forms.DockStyle.Fill
         Me.DataGridView2帐号.AllowUserToAddRows = False
+        Me.DataGridView2帐号.ReadOnly = True
         Me.DataGridView2帐号.BackgroundColor = System.Drawing.SystemColors.Window
         Me.DataGridView2帐号.ContextMenuStrip = Me.ContextMenuStrip1发布博文_帐号右键
         Me.DataGridView2帐号.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
@@ -568,7 +572,6 @@ Partial Class Form1
         '
         'DataGridView1发布博文_博文列表
         '
-        Me.DataGridView1发布博文_博文列表.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.DataGridView1发布博文_博文列表.AllowUserToAddRows = False
         Me.DataGridView1发布博文_博文列表.BackgroundColor = System.Drawing.SystemColors.Window
         Me.DataGridView1发布博文_博文列表.ContextMenuStrip = Me.ContextMenuStrip1发布博文_博文列表
@@ -586,7 +589,6 @@ Partial Class Form1
         Me.Panel1发布博文_博文分页框架.Controls.Add(Me.Button2发布博文_分页_上一页)
         Me.Panel1发布博文_博文分页框架.Controls.Add(Me.Button2发布博文_分页_首页)
         Me.Panel1发布博文_博文分页框架.Controls.Add(Me.Button2发布博文_添加博文)
-        Me.Panel1发布博文_博文分页框架.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.Panel1发布博文_博文分页框架.Location = New System.Drawing.Point(4, 522)
         Me.Panel1发布博文_博文分页框架.Name = "Panel1发布博文_博文分页框架"
         Me.Panel1发布博文_博文分页框架.Size = New System.Drawing.Size(976, 30)
@@ -751,7 +753,6 @@ Partial Class Form1
         'Panel1历史记录_博文列表
         '
         Me.Panel1历史记录_博文列表.Controls.Add(Me.DataGridView1历史记录_博文列表)
-        Me.Panel1历史记录_博文列表.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.Panel1历史记录_博文列表.Location = New System.Drawing.Point(208, 4)
         Me.Panel1历史记录_博文列表.Name = "Panel1历史记录_博文列表"
         Me.Panel1历史记录_博文列表.Size = New System.Drawing.Size(772, 566)
@@ -760,6 +761,7 @@ Partial Class Form1
         '
         Me.DataGridView1历史记录_博文列表.Dock = System.Windows.Forms.DockStyle.Fill
         Me.DataGridView1历史记录_博文列表.AllowUserToAddRows = False
+        Me.DataGridView1历史记录_博文列表.ReadOnly = True
         Me.DataGridView1历史记录_博文列表.BackgroundColor = System.Drawing.SystemColors.Window
         Me.DataGridView1历史记录_博文列表.ContextMenuStrip = Me.ContextMenuStrip1历史记录_博文列表
         Me.DataGridView1历史记录_博文列表.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn2历史记录_分类名称, Me.Column1历史记录_发布帐号, Me.Column1历史记录_发布时间, Me.DataGridViewTextBoxColumn1历史记录_标题, Me.DataGridViewTextBoxColumn4历史记录_tag, Me.Column1历史记录_博文地址, Me.DataGridViewTextBoxColumn3历史记录_博文id, Me.DataGridViewTextBoxColumn3历史记录_使用次数, Me.DataGridViewTextBoxColumn3历史记录_历史记录id})
@@ -773,7 +775,6 @@ Partial Class Form1
         Me.Panel1历史记录_分布框架.Controls.Add(Me.Button2历史记录_分页_下一页)
         Me.Panel1历史记录_分布框架.Controls.Add(Me.Button2历史记录_分页_上一页)
         Me.Panel1历史记录_分布框架.Controls.Add(Me.Button2历史记录_分页_首页)
-        Me.Panel1历史记录_分布框架.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.Panel1历史记录_分布框架.Location = New System.Drawing.Point(208, 574)
         Me.Panel1历史记录_分布框架.Name = "Panel1历史记录_分布框架"
         Me.Panel1历史记录_分布框架.Size = New System.Drawing.Size(772, 32)
@@ -1050,7 +1051,7 @@ Partial Class Form1
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1000, 680)
+        Me.ClientSize = New System.Drawing.Size(1000, 670)
         Me.Controls.Add(Me.TabControl1)
         Me.Controls.Add(Me.ToolStrip1)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)

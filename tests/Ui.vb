@@ -36,6 +36,9 @@ Public Module Ui
 
     Private Sub 应答(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            ' The program does not dispose its dialogs; Mono's finalizer of an undisposed form fails
+            ' when the test domain unloads.
+            If f.Modal Then GC.SuppressFinalize(f)
             If f.GetType().Name = "MessageBoxForm" Then
                 消息.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
                 f.DialogResult = If(回答.Count > 0, 回答.Dequeue(), DialogResult.OK)
