@@ -79,6 +79,8 @@ case "${1:-test}" in
     display
     web_stand_in
     export BROWSER_LOG=${BROWSER_LOG:-$ROOT/browser.log}
-    cd src/bin/Debug/net48 && exec mono part.exe
+    # The program ends its own process when its window closes.
+    (cd src/bin/Debug/net48 && mono part.exe) || true
+    kill "$WEB_PID" 2>/dev/null || true
     ;;
 esac
