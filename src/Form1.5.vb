@@ -70,9 +70,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub 勾选选中博文ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 勾选选中博文ToolStripMenuItem.Click
-        For Each row As DataGridViewRow In DataGridView1发布博文_博文列表.SelectedRows
-            row.Cells(Column1发布博文_确定发布.Index).Value = True
-        Next
+        ' A selected row has all its cells selected, so the cells cover whole rows as well.
         For Each cell As DataGridViewCell In DataGridView1发布博文_博文列表.SelectedCells
             DataGridView1发布博文_博文列表.Rows(cell.RowIndex).Cells(Column1发布博文_确定发布.Index).Value = True
         Next
@@ -83,7 +81,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Function 询问分类id(ByVal 提示 As String) As Integer
         Dim 名称 As String = InputBox(提示, "转移").Trim
-        Dim dt As DataTable = DatabaseHelper.GetDataTable("select 分类id from 分类 where 分类名称='" & 名称.Replace("\", "\\").Replace("'", "''") & "'")
+        Dim dt As DataTable = DatabaseHelper.GetDataTable("select 分类id from 分类 where 分类名称='" & DatabaseHelper.转义(名称) & "'")
         If dt.Rows.Count = 0 Then
             If 名称 <> "" Then MsgBox("分类[" & 名称 & "]不存在")
             Return -1
@@ -198,12 +196,21 @@ Partial Public Class Form1
         BlogHelper.FillTree(TreeView1发布博文_帐号分组)
     End Sub
 
-    Private Sub 修改分类_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem5.Click
+    ''' <summary>
+    ''' The selected group's node, or Nothing after asking for one when none or the root is selected.
+    ''' </summary>
+    Private Function 选中的分组() As TreeNode
         Dim node As TreeNode = TreeView1发布博文_帐号分组.SelectedNode
         If node Is Nothing OrElse CInt(node.Tag) = 0 Then
             MsgBox("请先选中分组")
-            Exit Sub
+            Return Nothing
         End If
+        Return node
+    End Function
+
+    Private Sub 修改分类_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem5.Click
+        Dim node As TreeNode = 选中的分组()
+        If node Is Nothing Then Exit Sub
         Dim f As New 发布博文_添加修改分类
         f.分类id = CInt(node.Tag)
         f.分类名称 = node.Text
@@ -215,11 +222,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub 删除分类_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem6.Click
-        Dim node As TreeNode = TreeView1发布博文_帐号分组.SelectedNode
-        If node Is Nothing OrElse CInt(node.Tag) = 0 Then
-            MsgBox("请先选中分组")
-            Exit Sub
-        End If
+        Dim node As TreeNode = 选中的分组()
+        If node Is Nothing Then Exit Sub
         If MsgBox("删除将附带删除此分类下的所有帐号！确定要删除么？", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "警告") = MsgBoxResult.Yes Then
             DatabaseHelper.删除(" from 分类 where 分类id=" & CInt(node.Tag))
             DatabaseHelper.删除(" from 帐号信息表 where 分类id=" & CInt(node.Tag))

@@ -32,7 +32,7 @@ Public Class 从淘宝导入
     End Sub
 
     Private Shared Function 转义(ByVal 值 As String) As String
-        Return HttpUtility.HtmlDecode(值).Replace("\", "\\").Replace("'", "''")
+        Return DataAccess.DatabaseHelper.转义(HttpUtility.HtmlDecode(值))
     End Function
 
     Private Sub Button2关闭窗口_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2关闭窗口.Click

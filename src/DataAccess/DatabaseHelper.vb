@@ -122,10 +122,17 @@ Module DatabaseHelper
     End Function
 
     ''' <summary>
+    ''' The text as the inside of a quoted SQL literal: backslashes and single quotes doubled.
+    ''' </summary>
+    Public Function 转义(ByVal text As String) As String
+        Return text.Replace("\", "\\").Replace("'", "''")
+    End Function
+
+    ''' <summary>
     ''' Adds a row with the text and the current time to 日志.
     ''' </summary>
     Public Sub 日志(ByVal text As String)
-        Execute("insert into 日志(内容,时间) values('" & text.Replace("\", "\\").Replace("'", "''") & "',now())")
+        Execute("insert into 日志(内容,时间) values('" & 转义(text) & "',now())")
     End Sub
 
 End Module
