@@ -37,8 +37,9 @@ Public Module Ui
     Private Sub 应答(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             ' The program does not dispose its dialogs; Mono's finalizer of an undisposed form fails
-            ' when the test domain unloads.
-            If f.Modal Then GC.SuppressFinalize(f)
+            ' when the test domain unloads, and that of a WebBrowser stops the browsers of a new main
+            ' window.
+            If f.Modal Then 不终结(f)
             If f.GetType().Name = "MessageBoxForm" Then
                 消息.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
                 f.DialogResult = If(回答.Count > 0, 回答.Dequeue(), DialogResult.OK)
@@ -58,6 +59,13 @@ Public Module Ui
                                   If Not f.IsDisposed AndAlso f.Visible Then f.Close()
                               End Sub)
             End If
+        Next
+    End Sub
+
+    Private Sub 不终结(ByVal 控件 As Control)
+        GC.SuppressFinalize(控件)
+        For Each 子控件 As Control In 控件.Controls
+            不终结(子控件)
         Next
     End Sub
 
