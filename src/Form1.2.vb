@@ -180,8 +180,8 @@ Partial Public Class Form1
             ' The UPDATE has no WHERE clause, so every row of 最后的 receives the value; the table is
             ' used as a single settings record.
             Dim cmd As New MySqlCommand("update 最后的 set 统计代码=@统计代码", conn)
-            ' OleDb binds parameters by position rather than by name, so the single placeholder
-            ' takes this single value.
+            ' MySqlConnector binds parameters by name, so the placeholder @统计代码 takes this
+            ' value.
             cmd.Parameters.AddWithValue("@统计代码", TextBox1程序设置_统计代码.Text.Trim)
             cmd.ExecuteNonQuery()
             ' Close is reached only when every earlier step succeeds; the message box then reports

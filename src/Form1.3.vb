@@ -84,7 +84,7 @@ Partial Public Class Form1
             If MsgBox("确定删除选中产品?", MsgBoxStyle.YesNo + MsgBoxStyle.Exclamation, "删除产品") = MsgBoxResult.Yes And DataGridView1程序设置_产品管理.CurrentRow.Cells("big_linkurl").Value.ToString <> "" Then
                 ' The database row is removed first, then the local file. Path.GetFileName keeps
                 ' only the last segment of c_linkurl, so a value ending in /abc.jpg deletes
-                ' StartupPath\abc.jpg. File.Delete does not throw when that file is absent.
+                ' StartupPath\goodsimg\abc.jpg. File.Delete does not throw when that file is absent.
                 DatabaseHelper.ExecuteSettingsSql("delete from 产品列表 where id=" & DataGridView1程序设置_产品管理.CurrentRow.Cells("id").Value.ToString)
                 File.Delete(Application.StartupPath & "\goodsimg\" & Path.GetFileName(DataGridView1程序设置_产品管理.CurrentRow.Cells("c_linkurl").Value.ToString))
 
@@ -461,8 +461,8 @@ Partial Public Class Form1
             If DataGridView1历史记录_博文列表.CurrentRow.Cells("网址").Value.ToString <> "" Then
 
                 ' The history record is deleted through ExecuteSql, not ExecuteSettingsSql as the
-                ' products are. The grid row is then removed in place without a reload, so the
-                ' tree and the total count are not refreshed here.
+                ' products are. The grid row is then removed and the page is read again below;
+                ' the tree is not refreshed here.
                 DatabaseHelper.ExecuteSql("delete from DW_历史记录 where id=" & DataGridView1历史记录_博文列表.CurrentRow.Cells("id").Value.ToString)
 
                 DataGridView1历史记录_博文列表.Rows.RemoveAt(DataGridView1历史记录_博文列表.CurrentCell.RowIndex)

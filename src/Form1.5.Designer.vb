@@ -229,6 +229,7 @@ Partial Class Form1
         Me.TabPage1程序设置.Controls.Add(Me.GroupBox2程序设置_自定义尾部)
         Me.TabPage1程序设置.Controls.Add(Me.GroupBox1程序设置_自定义博文头部)
         Me.TabPage1程序设置.Controls.Add(Me.GroupBox1程序设置_添加统计代码)
+        Me.TabPage1程序设置.Size = New System.Drawing.Size(992, 619)
         Me.TabPage1程序设置.UseVisualStyleBackColor = True
         Me.TabPage1程序设置.Name = "TabPage1程序设置"
         Me.TabPage1程序设置.Text = "程序设置"

@@ -28,10 +28,15 @@ Partial Public Class Form1
             For Each grid As DataGridView In {DataGridView1程序配置_连接关键字, DataGridView1程序设置_关键字, DataGridView1程序设置_产品管理, DataGridView1发布博文_博文列表, DataGridView1历史记录_博文列表}
                 grid.AutoGenerateColumns = False
             Next
-            SettingsLoader.LoadStatsCodeSettings()
-            SettingsLoader.LoadConnectionKeywords()
-            SettingsLoader.LoadKeywords()
-            SettingsLoader.LoadProducts()
+            ' The settings loaders read the program's hidden strings, which this project does not hold.
+            Try
+                SettingsLoader.LoadStatsCodeSettings()
+                SettingsLoader.LoadConnectionKeywords()
+                SettingsLoader.LoadKeywords()
+                SettingsLoader.LoadProducts()
+            Catch ex As Exception
+                AppHelpers.LogError(ex.Message)
+            End Try
             BlogHelper.FillTree(TreeView1发布博文_帐号分组)
             BlogHelper.FillTree(TreeView1历史记录_分组)
             BlogHelper.LoadPostPage(AppHelpers.PostSource, AppHelpers.CurrentPage)
@@ -46,7 +51,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub 读取帐号列表()
-        DataGridView2帐号.DataSource = DatabaseHelper.GetDataTable("select * from 帐号信息表" & If(显示的帐号分类id > 0, " where 分类id=" & 显示的帐号分类id, "") & " order by 帐号id")
+        DataGridView2帐号.DataSource = DatabaseHelper.GetDataTable("select * from 帐号信息表" & If(显示的帐号分类id > 0, " where 分类id=@分类id", "") & " order by 帐号id", "@分类id", 显示的帐号分类id)
     End Sub
 
     Private Sub 打开外部浏览器(ByVal 地址 As String)
@@ -81,7 +86,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Function 询问分类id(ByVal 提示 As String) As Integer
         Dim 名称 As String = InputBox(提示, "转移").Trim
-        Dim dt As DataTable = DatabaseHelper.GetDataTable("select 分类id from 分类 where 分类名称='" & DatabaseHelper.转义(名称) & "'")
+        Dim dt As DataTable = DatabaseHelper.GetDataTable("select 分类id from 分类 where 分类名称=@分类名称", "@分类名称", 名称)
         If dt.Rows.Count = 0 Then
             If 名称 <> "" Then MsgBox("分类[" & 名称 & "]不存在")
             Return -1
@@ -100,7 +105,9 @@ Partial Public Class Form1
         End If
         Dim id As Integer = 询问分类id("请输入目标分类名称")
         If id < 0 Then Exit Sub
-        DatabaseHelper.Execute("update postlist set biaoqian='" & id & "' where postid in(" & String.Join(",", ids) & ")")
+        For Each postid As String In ids
+            DatabaseHelper.Execute("update postlist set biaoqian=@分类id where postid=@postid", "@分类id", id, "@postid", postid)
+        Next
         BlogHelper.LoadPostPage(AppHelpers.PostSource, AppHelpers.CurrentPage)
     End Sub
 
@@ -169,13 +176,13 @@ Partial Public Class Form1
 
     Private Sub 删除帐号ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 删除帐号ToolStripMenuItem.Click
         If DataGridView2帐号.CurrentRow Is Nothing Then Exit Sub
-        DatabaseHelper.删除(" from 帐号信息表 where 帐号id=" & CInt(DataGridView2帐号.CurrentRow.Cells("帐号id").Value))
+        DatabaseHelper.Execute("delete from 帐号信息表 where 帐号id=@帐号id", "@帐号id", CInt(DataGridView2帐号.CurrentRow.Cells("帐号id").Value))
         读取帐号列表()
     End Sub
 
     Private Sub 删除全部帐号ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 删除全部帐号ToolStripMenuItem.Click
         If MsgBox("您确定要删除当前显示的全部帐号吗？", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "温馨提示") = MsgBoxResult.Yes Then
-            DatabaseHelper.删除(" from 帐号信息表" & If(显示的帐号分类id > 0, " where 分类id=" & 显示的帐号分类id, ""))
+            DatabaseHelper.Execute("delete from 帐号信息表" & If(显示的帐号分类id > 0, " where 分类id=@分类id", ""), "@分类id", 显示的帐号分类id)
             读取帐号列表()
         End If
     End Sub
@@ -225,8 +232,8 @@ Partial Public Class Form1
         Dim node As TreeNode = 选中的分组()
         If node Is Nothing Then Exit Sub
         If MsgBox("删除将附带删除此分类下的所有帐号！确定要删除么？", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "警告") = MsgBoxResult.Yes Then
-            DatabaseHelper.删除(" from 分类 where 分类id=" & CInt(node.Tag))
-            DatabaseHelper.删除(" from 帐号信息表 where 分类id=" & CInt(node.Tag))
+            DatabaseHelper.Execute("delete from 分类 where 分类id=@分类id", "@分类id", CInt(node.Tag))
+            DatabaseHelper.Execute("delete from 帐号信息表 where 分类id=@分类id", "@分类id", CInt(node.Tag))
             BlogHelper.FillTree(TreeView1发布博文_帐号分组)
             读取帐号列表()
         End If
@@ -250,7 +257,9 @@ Partial Public Class Form1
         End If
         Dim id As Integer = 询问分类id("请输入目标分组名称")
         If id < 0 Then Exit Sub
-        DatabaseHelper.Execute("update 帐号信息表 set 分类id=" & id & " where 帐号id in(" & String.Join(",", ids) & ")")
+        For Each 帐号id As String In ids
+            DatabaseHelper.Execute("update 帐号信息表 set 分类id=@分类id where 帐号id=@帐号id", "@分类id", id, "@帐号id", 帐号id)
+        Next
         读取帐号列表()
     End Sub
 

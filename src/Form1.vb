@@ -21,7 +21,7 @@ Partial Public Class Form1
     ''' </summary>
     Private _cookies As New CookieCollection
     ''' <summary>
-    ''' Set by SendLogin测试 only when login succeeds, from the cookies of the second response.
+    ''' Not set: SendLogin测试 keeps the login's cookies in _cookies, which GetModel and GetModel2 read.
     ''' </summary>
     Private _loginCookies As CookieCollection
 

@@ -54,8 +54,8 @@ Public Class 添加博文
                 '添加博文
                 Dim infoid As Integer = DatabaseHelper.ExecuteSql(AddArclistSql)
                 ' The body goes into postinfo under the id returned by ExecuteSql, which links it
-                ' to the new postlist row. OLE DB binds parameters by position, so the
-                ' AddWithValue calls must follow the order of the placeholders.
+                ' to the new postlist row. MySqlConnector binds parameters by name, so each
+                ' AddWithValue call names its placeholder.
                 Dim myoleconn As New MySqlConnector.MySqlConnection '新建连接
                 myoleconn.ConnectionString = DatabaseHelper.DBConstr() '连接字符串
                 myoleconn.Open() '打开连接

@@ -25,7 +25,7 @@ Public Class 分类管理
                 ' One count query runs per row, so 10 categories cost 10 extra queries.
                 Dim dtb As DataTable = DatabaseHelper.查询数据库信息("select count(*) as 文章数量 from 帐号信息表 where 分类id=" & i分类id)
                 If dtb.Rows.Count > 0 Then
-                    ' The count of 新浪博客 rows is written into cell index 2.
+                    ' The count of 帐号信息表 rows is written into cell index 2.
                     DataGridView1.Rows(i).Cells(2).Value = dtb.Rows(0).Item("文章数量").ToString
                 End If
             End If
@@ -93,7 +93,7 @@ Public Class 分类管理
                 Dim dtb As DataTable = DatabaseHelper.查询数据库信息("select * from 帐号信息表 where 分类id=" & i分类id)
                 If dtb.Rows.Count > 0 Then
                     For Each drr As DataRow In dtb.Rows
-                        ' Each account's 帐号 value is joined into the SQL without quotes.
+                        ' Each account's 帐号名称 value is joined into the SQL in quotes.
                         DatabaseHelper.操作数据库("delete from 帐号信息表 where 帐号名称='" & drr("帐号名称").ToString & "'")
                     Next
                     DatabaseHelper.操作数据库("delete from 帐号信息表 where 分类id=" & i分类id)

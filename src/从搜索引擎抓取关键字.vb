@@ -18,10 +18,10 @@ Public Class 从搜索引擎抓取关键字
         Dim 新增 As Integer = 0
         ListBox1.Items.Clear()
         For Each m As Match In Regex.Matches(Regex.Match(页面, "s:\[(.*?)\]").Groups(1).Value, """([^""]+)""")
-            Dim 词 As String = DataAccess.DatabaseHelper.转义(m.Groups(1).Value)
-            ListBox1.Items.Add(m.Groups(1).Value)
-            If DataAccess.DatabaseHelper.GetDataTable("select 关键字id from 关键字 where 名称='" & 词 & "'").Rows.Count = 0 Then
-                DataAccess.DatabaseHelper.Execute("insert into 关键字(名称) values('" & 词 & "')")
+            Dim 词 As String = m.Groups(1).Value
+            ListBox1.Items.Add(词)
+            If DataAccess.DatabaseHelper.GetDataTable("select 关键字id from 关键字 where 名称=@名称", "@名称", 词).Rows.Count = 0 Then
+                DataAccess.DatabaseHelper.Execute("insert into 关键字(名称) values(@名称)", "@名称", 词)
                 新增 += 1
             End If
         Next

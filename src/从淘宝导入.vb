@@ -25,15 +25,11 @@ Public Class 从淘宝导入
             Using 下载 As New WebClient
                 下载.DownloadFile(m.Groups(4).Value, 图片)
             End Using
-            DataAccess.DatabaseHelper.Execute("insert into 产品列表(名称,单价,图片,购买地址) values('" & 转义(m.Groups(2).Value) & "','" & 转义(m.Groups(3).Value) & "','" & 转义(图片) & "','" & 转义(m.Groups(1).Value) & "')")
+            DataAccess.DatabaseHelper.Execute("insert into 产品列表(名称,单价,图片,购买地址) values(@名称,@单价,@图片,@购买地址)", "@名称", HttpUtility.HtmlDecode(m.Groups(2).Value), "@单价", HttpUtility.HtmlDecode(m.Groups(3).Value), "@图片", 图片, "@购买地址", HttpUtility.HtmlDecode(m.Groups(1).Value))
             ListBox1.Items.Add(m.Groups(2).Value)
         Next
         Label2.Text = "导入" & ListBox1.Items.Count & "个产品"
     End Sub
-
-    Private Shared Function 转义(ByVal 值 As String) As String
-        Return DataAccess.DatabaseHelper.转义(HttpUtility.HtmlDecode(值))
-    End Function
 
     Private Sub Button2关闭窗口_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2关闭窗口.Click
         Me.Close()

@@ -135,13 +135,13 @@ Public Class AccountTests
                                                             Assert.Equal("鞋子", g.TextBox1.Text)
                                                             g.TextBox1.Text = "女装"
                                                             g.Button1确定.PerformClick()
-                                                            g.TextBox1.Text = "凉鞋"
+                                                            g.TextBox1.Text = "凉'鞋"
                                                             g.Button1确定.PerformClick()
                                                             已关闭 = Not g.Visible
                                                         End Sub
                    f.ToolStripMenuItem5.PerformClick()
                    Assert.True(已关闭)
-                   Assert.Equal("凉鞋", 树.Nodes(0).Nodes(2).Text)
+                   Assert.Equal("凉'鞋", 树.Nodes(0).Nodes(2).Text)
                    Dim 凉鞋 As Integer = CInt(树.Nodes(0).Nodes(2).Tag)
                    新帐号("a1", CInt(女装))
                    新帐号("a2", CInt(女装))
@@ -154,7 +154,7 @@ Public Class AccountTests
                    Ui.输入.Enqueue("没有的分组")
                    f.ToolStripMenuItem8博文发布_帐号_帐号转移.PerformClick()
                    Assert.Equal({"分类[没有的分组]不存在"}, Ui.消息.ToArray())
-                   Ui.输入.Enqueue("凉鞋")
+                   Ui.输入.Enqueue("凉'鞋")
                    f.ToolStripMenuItem8博文发布_帐号_帐号转移.PerformClick()
                    Assert.Equal("3", Db.值("select count(*) from 帐号信息表 where 分类id=" & 凉鞋))
                    树.SelectedNode = 树.Nodes(0).Nodes(2)

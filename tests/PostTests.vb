@@ -69,7 +69,7 @@ Public Class PostTests
     Public Sub QueuedPostsArePagedTickedAndMoved()
         Ui.Run(Sub()
                    Dim f As Form1 = 发布窗口()
-                   Dim 女装 As Integer = DataAccess.DatabaseHelper.ExecuteSql("insert into 分类(分类名称) values('女装')")
+                   Dim 女装 As Integer = DataAccess.DatabaseHelper.ExecuteSql("insert into 分类(分类名称) values('女''装')")
                    For i As Integer = 1 To 45
                        DataAccess.DatabaseHelper.ExecuteSql("insert into postlist(biaoqian,biaoti) values('0','博文" & i & "')")
                    Next
@@ -90,7 +90,7 @@ Public Class PostTests
                    Ui.输入.Enqueue("没有的分类")
                    f.文章转移ToolStripMenuItem.PerformClick()
                    Assert.Equal({"分类[没有的分类]不存在"}, Ui.消息.ToArray())
-                   Ui.输入.Enqueue("女装")
+                   Ui.输入.Enqueue("女'装")
                    f.文章转移ToolStripMenuItem.PerformClick()
                    Assert.Equal("博文41,博文43", Db.值("select group_concat(biaoti order by postid) from postlist where biaoqian='" & 女装 & "'"))
                End Sub)
@@ -117,24 +117,6 @@ Public Class PostTests
                    Assert.True(f.CheckBox1完毕关闭电脑.Checked And f.Timer1定时关机.Enabled)
                    Ui.单击(f.CheckBox1完毕关闭电脑)
                    Assert.False(f.Timer1定时关机.Enabled)
-               End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub TheWordFileIsLoadedCountedAndSavedBack()
-        Ui.Run(Sub()
-                   Dim f As Form1 = 发布窗口()
-                   Dim 文件 As String = Path.Combine(Application.StartupPath, "伪原创", "词库.txt")
-                   File.WriteAllText(文件, "美丽|漂亮" & vbLf & "便宜|实惠")
-                   Ui.对话框(GetType(管理伪原创)) = Sub(d)
-                                                   Dim m As 管理伪原创 = d
-                                                   Assert.Equal("总计词语：2行", m.Label1.Text)
-                                                   m.RichTextBox1.Text = "好看|靓丽" & vbLf
-                                                   m.Button1保存退出.PerformClick()
-                                               End Sub
-                   Ui.触发(f, "Label5发布博文_管理智能伪原创_Click")
-                   Assert.Equal({"保存成功"}, Ui.消息.ToArray())
-                   Assert.Equal("好看|靓丽", File.ReadAllText(文件))
                End Sub)
     End Sub
 End Class

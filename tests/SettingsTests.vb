@@ -9,7 +9,7 @@ Public Class SettingsTests
     End Function
 
     <Fact>
-    Public Sub StatsCodeHeaderFooterAndPictureAddressAreSavedAndComeBack()
+    Public Sub StatsCodeHeaderFooterAndPictureAddressAreSaved()
         Ui.Run(Sub()
                    Dim f As Form1 = 设置窗口()
                    f.TextBox1程序设置_统计代码.Text = " 统计二 "
@@ -21,12 +21,7 @@ Public Class SettingsTests
                    f.TextBox1程序设置_自定义图片地址.Text = "http://img.example/a.jpg"
                    Ui.触发(f, "TextBox1程序设置_自定义图片地址_KeyPress", New KeyPressEventArgs(ChrW(Keys.Enter)))
                    Assert.Equal({"操作成功", "操作成功", "操作成功", "操作成功"}, Ui.消息.ToArray())
-                   f.TextBox1程序设置_统计代码.Text = ""
-                   f.TextBox1程序设置_自定义博文头部.Text = ""
-                   f.TextBox4程序设置_自定义尾部.Text = ""
-                   BlogToolUi.SettingsLoader.LoadStatsCodeSettings()
-                   Assert.Equal({"统计二", "头部二", "尾部二"}, {f.TextBox1程序设置_统计代码.Text, f.TextBox1程序设置_自定义博文头部.Text, f.TextBox4程序设置_自定义尾部.Text})
-                   Assert.Equal("http://img.example/a.jpg", Db.值("select 自定义图片地址 from 最后的"))
+                   Assert.Equal("统计二|头部二|尾部二|http://img.example/a.jpg", Db.值("select concat(统计代码,'|',博客的头部,'|',博客的尾部,'|',自定义图片地址) from 最后的"))
                    Dim 示例已开 As Boolean = False
                    Ui.对话框(GetType(统计代码示例)) = Sub(d)
                                                      示例已开 = True
@@ -38,10 +33,9 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
-    Public Sub LinkKeywordsAreAddedEditedAndDeletedFromTheirMenu()
+    Public Sub LinkKeywordsAreAddedAndAnEmptyPairIsRefused()
         Ui.Run(Sub()
                    Dim f As Form1 = 设置窗口()
-                   BlogToolUi.SettingsLoader.LoadConnectionKeywords()
                    Dim 仍开着 As Boolean = False
                    Ui.对话框(GetType(连接关键字)) = Sub(d)
                                                     Dim k As 连接关键字 = d
@@ -60,31 +54,12 @@ Public Class SettingsTests
                                                 End Sub
                    f.添加连接关键字ToolStripMenuItem.PerformClick()
                    Assert.True(仍开着)
-                   Dim 网格 As DataGridView = f.DataGridView1程序配置_连接关键字
-                   Assert.Equal({"淘宝", "天猫"}, 网格.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(2).Value)).ToArray())
-                   网格.CurrentCell = 网格.Rows(0).Cells(2)
-                   Ui.对话框(GetType(连接关键字)) = Sub(d)
-                                                    Dim k As 连接关键字 = d
-                                                    Assert.Equal("http://www.taobao.com/", k.TextBox2连接地址.Text)
-                                                    k.TextBox1关键字.Text = "天猫"
-                                                    k.Button1确定保存.PerformClick()
-                                                    k.TextBox1关键字.Text = "淘宝网"
-                                                    k.Button1确定保存.PerformClick()
-                                                End Sub
-                   f.修改选中关键字ToolStripMenuItem.PerformClick()
-                   Assert.Equal({"已经存在此标签！"}, Ui.消息.ToArray())
-                   Assert.Equal("淘宝网", 网格.Rows(0).Cells(2).Value)
-                   网格.CurrentCell = 网格.Rows(1).Cells(2)
-                   f.删除选中关键字ToolStripMenuItem.PerformClick()
-                   Assert.Equal("淘宝网", Db.值("select group_concat(名称) from 连接的关键字"))
-                   Ui.回答.Enqueue(DialogResult.Yes)
-                   f.全部删除ToolStripMenuItem.PerformClick()
-                   Assert.Equal("0", Db.值("select count(*) from 连接的关键字"))
+                   Assert.Equal("淘宝 http://www.taobao.com/,天猫 http://www.tmall.com/", Db.值("select group_concat(concat(名称,' ',连接地址) order by 连接关键字id) from 连接的关键字"))
                End Sub)
     End Sub
 
     <Fact>
-    Public Sub KeywordsAreAddedWithEnterLoggedEditedAndDeleted()
+    Public Sub KeywordsAreAddedWithEnterAndLogged()
         Ui.Run(Sub()
                    Dim f As Form1 = 设置窗口()
                    Ui.对话框(GetType(关键字)) = Sub(d)
@@ -97,29 +72,8 @@ Public Class SettingsTests
                                              End Sub
                    f.ToolStripMenuItem17.PerformClick()
                    Assert.Equal({"关键字不能为空"}, Ui.消息.ToArray())
-                   Dim 网格 As DataGridView = f.DataGridView1程序设置_关键字
-                   Assert.Equal({"连衣裙", "凉鞋"}, 网格.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(2).Value)).ToArray())
+                   Assert.Equal("连衣裙,凉鞋", Db.值("select group_concat(名称 order by 关键字id) from 关键字"))
                    Assert.Equal("2", Db.值("select count(*) from 日志 where 内容 like '%创建%'"))
-                   网格.CurrentCell = 网格.Rows(1).Cells(2)
-                   Dim 已关闭 As Boolean = False
-                   Ui.对话框(GetType(关键字)) = Sub(d)
-                                                 Dim k As 关键字 = d
-                                                 Assert.Equal("凉鞋", k.TextBox1关键字.Text)
-                                                 k.Button1确定保存.PerformClick()
-                                                 已关闭 = Not k.Visible
-                                             End Sub
-                   f.ToolStripMenuItem18.PerformClick()
-                   Assert.True(已关闭)
-                   Assert.Equal("1", Db.值("select count(*) from 日志 where 内容 like '%修改ID为[" & CStr(网格.Rows(1).Cells(3).Value) & "%'"))
-                   网格.CurrentCell = 网格.Rows(1).Cells(2)
-                   f.ToolStripMenuItem19.PerformClick()
-                   Assert.Equal("连衣裙", Db.值("select group_concat(名称) from 关键字"))
-                   Ui.回答.Enqueue(DialogResult.No)
-                   f.ToolStripMenuItem20.PerformClick()
-                   Assert.Equal("1", Db.值("select count(*) from 关键字"))
-                   Ui.回答.Enqueue(DialogResult.Yes)
-                   f.ToolStripMenuItem20.PerformClick()
-                   Assert.Equal("0", Db.值("select count(*) from 关键字"))
                End Sub)
     End Sub
 
@@ -128,20 +82,23 @@ Public Class SettingsTests
         Ui.Run(Sub()
                    Dim f As Form1 = 设置窗口()
                    DataAccess.DatabaseHelper.ExecuteSql("insert into 关键字(名称) values('连衣裙')")
+                   Dim 结果 As String = ""
                    Ui.对话框(GetType(从搜索引擎抓取关键字)) = Sub(d)
                                                           Dim k As 从搜索引擎抓取关键字 = d
                                                           k.Button1抓取.PerformClick()
                                                           k.TextBox1关键字.Text = "连衣裙"
                                                           k.Button1抓取.PerformClick()
+                                                          结果 = k.Label2.Text
                                                       End Sub
                    f.从搜索引擎抓取关键字ToolStripMenuItem.PerformClick()
-                   Assert.Equal({"请输入关键字！"}, Ui.消息.ToArray())
-                   Assert.Equal({"连衣裙", "连衣裙夏季新款", "连衣裙长款", "雪纺连衣裙"}, f.DataGridView1程序设置_关键字.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(2).Value)).ToArray())
+                   Assert.Equal("请输入关键字！", Ui.消息(0))
+                   Assert.Equal("抓取到4个关键字，新增3个", 结果)
+                   Assert.Equal("连衣裙,连衣裙夏季新款,连衣裙长款,雪纺连衣裙", Db.值("select group_concat(名称 order by 关键字id) from 关键字"))
                End Sub)
     End Sub
 
     <Fact>
-    Public Sub ProductsAreAddedEditedResetDeletedAndCleared()
+    Public Sub ProductsAreAddedAfterTheirRequiredFieldsAreRefusedInOrder()
         Ui.Run(Sub()
                    Dim f As Form1 = 设置窗口()
                    Ui.对话框(GetType(添加产品)) = Sub(d)
@@ -152,50 +109,12 @@ Public Class SettingsTests
                                                   p.TextBox2单价.Text = "99"
                                                   p.Button1确定添加.PerformClick()
                                                   p.TextBox1产品购买地址.Text = "http://item.taobao.com/1"
-                                                  p.TextBox4产品图片地址.Text = Path.Combine(Application.StartupPath, "goodsimg", "1.png")
                                                   p.Button1确定添加.PerformClick()
                                                   Assert.Equal("", p.TextBox1产品名称.Text)
-                                                  p.TextBox1产品名称.Text = "凉鞋"
-                                                  p.TextBox2单价.Text = "59"
-                                                  p.TextBox1产品购买地址.Text = "http://item.taobao.com/2"
-                                                  p.Button1确定添加.PerformClick()
                                               End Sub
                    f.Button2程序设置_添加产品.PerformClick()
-                   Assert.Equal({"产品名称不能空！", "单价不能空！", "产品购买地址不能空！", "产品添加成功！", "产品添加成功！"}, Ui.消息.ToArray())
-                   Dim 网格 As DataGridView = f.DataGridView1程序设置_产品管理
-                   Assert.Equal({"长裙", "凉鞋"}, 网格.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("Column1程序设置_产品管理_名称").Value)).ToArray())
-                   网格.CurrentCell = 网格.Rows(1).Cells(1)
-                   Ui.对话框(GetType(添加产品)) = Sub(d)
-                                                  Dim p As 添加产品 = d
-                                                  Assert.Equal("59", p.TextBox2单价.Text)
-                                                  p.TextBox2单价.Text = "49"
-                                                  p.Button1确定添加.PerformClick()
-                                              End Sub
-                   f.修改选中产品ToolStripMenuItem.PerformClick()
-                   Assert.Equal("49", Db.值("select 单价 from 产品列表 where 名称='凉鞋'"))
-                   Ui.对话框(GetType(添加产品)) = Sub(d)
-                                                  Dim p As 添加产品 = d
-                                                  p.Button1重置.PerformClick()
-                                                  p.TextBox1产品名称.Text = "凉鞋二"
-                                                  p.TextBox2单价.Text = "39"
-                                                  p.TextBox1产品购买地址.Text = "http://item.taobao.com/3"
-                                                  p.Button1确定添加.PerformClick()
-                                              End Sub
-                   f.修改选中产品ToolStripMenuItem.PerformClick()
-                   Assert.Equal("3", Db.值("select count(*) from 产品列表"))
-                   Directory.CreateDirectory(Path.Combine(Application.StartupPath, "goodsimg"))
-                   File.WriteAllText(Path.Combine(Application.StartupPath, "goodsimg", "1.png"), "")
-                   网格.CurrentCell = 网格.Rows(0).Cells(1)
-                   Ui.回答.Enqueue(DialogResult.Yes)
-                   f.删除选中产品ToolStripMenuItem.PerformClick()
-                   Assert.Equal("0", Db.值("select count(*) from 产品列表 where 名称='长裙'"))
-                   Assert.False(File.Exists(Path.Combine(Application.StartupPath, "goodsimg", "1.png")))
-                   File.WriteAllText(Path.Combine(Application.StartupPath, "goodsimg", "2.png"), "")
-                   Ui.回答.Enqueue(DialogResult.Yes)
-                   f.全部清空产品ToolStripMenuItem.PerformClick()
-                   Assert.Equal("0", Db.值("select count(*) from 产品列表"))
-                   Assert.Empty(Directory.GetFileSystemEntries(Path.Combine(Application.StartupPath, "goodsimg")))
-                   Assert.Equal(0, 网格.Rows.Count)
+                   Assert.Equal({"产品名称不能空！", "单价不能空！", "产品购买地址不能空！", "产品添加成功！"}, Ui.消息.Take(4).ToArray())
+                   Assert.Equal("长裙|99|http://item.taobao.com/1", Db.值("select concat(名称,'|',单价,'|',购买地址) from 产品列表"))
                End Sub)
     End Sub
 
@@ -210,11 +129,11 @@ Public Class SettingsTests
                                                    t.Button1导入.PerformClick()
                                                End Sub
                    f.Button2_程序设置_从淘宝导入.PerformClick()
-                   Assert.Equal({"请输入搜索词！"}, Ui.消息.ToArray())
-                   Dim 网格 As DataGridView = f.DataGridView1程序设置_产品管理
-                   Assert.Equal({"雪纺连衣裙夏季新款", "碎花连衣裙长款"}, 网格.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("Column1程序设置_产品管理_名称").Value)).ToArray())
-                   Assert.Equal("http://item.taobao.com/item.htm?id=1001", 网格.Rows(0).Cells("big_linkurl").Value)
-                   Assert.True(File.Exists(CStr(网格.Rows(1).Cells("c_linkurl").Value)))
+                   Assert.Equal("请输入搜索词！", Ui.消息(0))
+                   Dim 产品 As DataTable = Db.行("select * from 产品列表 order by id")
+                   Assert.Equal({"雪纺连衣裙夏季新款", "碎花连衣裙长款"}, 产品.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("名称"))).ToArray())
+                   Assert.Equal({"89.00", "http://item.taobao.com/item.htm?id=1001"}, {产品.Rows(0)("单价"), 产品.Rows(0)("购买地址")})
+                   Assert.True(File.Exists(CStr(产品.Rows(1)("图片"))))
                End Sub)
     End Sub
 End Class

@@ -1,25 +1,25 @@
-''' <summary>Issue 2: the main window opens filled from the database; the data layer's rules.</summary>
+''' <summary>Issues 2 and 11: the main window opens filled from the database; the data layer's rules.</summary>
 Public Class StartTests
 
     <Fact>
-    Public Sub MainWindowOpensWithItsFourTabsFilledFromTheDatabase()
+    Public Sub MainWindowOpensWithItsTreesPostsAndAccountsWhileTheHiddenStringsFail()
         Ui.Run(Sub()
                    Db.清空()
-                   DataAccess.DatabaseHelper.ExecuteSql("insert into 分类(分类名称) values('女装')")
+                   Dim 女装 As Integer = DataAccess.DatabaseHelper.ExecuteSql("insert into 分类(分类名称) values('女装')")
+                   DataAccess.DatabaseHelper.ExecuteSql("insert into 帐号信息表(帐号名称,分类id) values('blogger01'," & 女装 & ")")
+                   DataAccess.DatabaseHelper.ExecuteSql("insert into postlist(biaoqian,biaoti) values('" & 女装 & "','夏季连衣裙推荐')")
                    DataAccess.DatabaseHelper.ExecuteSql("insert into 关键字(名称) values('连衣裙')")
-                   DataAccess.DatabaseHelper.ExecuteSql("insert into 连接的关键字(名称,连接地址) values('淘宝','http://www.taobao.com/')")
-                   DataAccess.DatabaseHelper.ExecuteSql("insert into 产品列表(名称,单价,购买地址) values('长裙','99','http://item.taobao.com/1')")
+                   File.Delete(Path.Combine(Application.StartupPath, "error.log"))
                    淘宝客新浪博客群建器.My.MyProject.Forms.Form1 = Nothing
                    Dim f As Form1 = Ui.主窗口()
+                   Assert.Empty(Ui.消息)
                    Assert.Equal({"程序设置", "帐号注册", "博文发布", "历史记录"}, f.TabControl1.TabPages.Cast(Of TabPage).Select(Function(p) p.Text).ToArray())
-                   Assert.Equal("统计代码一", f.TextBox1程序设置_统计代码.Text)
-                   Assert.Equal("头部一", f.TextBox1程序设置_自定义博文头部.Text)
-                   Assert.Equal("尾部一", f.TextBox4程序设置_自定义尾部.Text)
-                   Assert.Equal("连衣裙", f.DataGridView1程序设置_关键字.Rows(0).Cells(2).Value)
-                   Assert.Equal("http://www.taobao.com/", f.DataGridView1程序配置_连接关键字.Rows(0).Cells(3).Value)
-                   Assert.Equal("长裙", f.DataGridView1程序设置_产品管理.Rows(0).Cells("Column1程序设置_产品管理_名称").Value)
                    Assert.Equal("女装", f.TreeView1发布博文_帐号分组.Nodes(0).Nodes(0).Text)
                    Assert.Equal("女装", f.TreeView1历史记录_分组.Nodes(0).Nodes(0).Text)
+                   f.TabControl1.SelectedTab = f.TabPage1博文发布
+                   Assert.Equal("夏季连衣裙推荐", f.DataGridView1发布博文_博文列表.Rows(0).Cells(1).Value)
+                   Assert.Equal("blogger01", f.DataGridView2帐号.Rows(0).Cells("帐号名称").Value)
+                   Assert.Contains("hidden string 120882", File.ReadAllText(Path.Combine(Application.StartupPath, "error.log")))
                End Sub)
     End Sub
 

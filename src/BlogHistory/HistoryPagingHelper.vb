@@ -12,7 +12,7 @@ Module HistoryPagingHelper
         Form1.DataGridView1历史记录_博文列表.DataSource = Nothing '清空内存
         Dim 条件 As String = ""
 
-        ' A zero or negative ID adds no record filter.
+        ' A zero or negative ID adds no group filter.
         If 历史记录ID > 0 Then
             条件 += " and A.分类id=" & 历史记录ID
         End If

@@ -13,7 +13,7 @@ Module BlogHelper
     Public Sub LoadPostPage(ByVal 条件 As String, ByVal 页码 As Integer)
         Dim 总数 As Integer = CInt(DataAccess.DatabaseHelper.ExecuteScalar("select count(*) from postlist where 1=1 " & 条件))
         AppSettings.AppHelpers.LastPage = Math.Max(1, (总数 + AppSettings.AppHelpers.页码单位 - 1) \ AppSettings.AppHelpers.页码单位)
-        Form1.DataGridView1发布博文_博文列表.DataSource = DataAccess.DatabaseHelper.GetDataTable("select postlist.*,分类.分类名称 from postlist left join 分类 on postlist.biaoqian=分类.分类id where 1=1 " & 条件 & " order by postid limit " & (Math.Max(1, 页码) - 1) * AppSettings.AppHelpers.页码单位 & "," & AppSettings.AppHelpers.页码单位)
+        Form1.DataGridView1发布博文_博文列表.DataSource = DataAccess.DatabaseHelper.GetDataTable("select postlist.*,分类.分类名称 from postlist left join 分类 on postlist.biaoqian=分类.分类id where 1=1 " & 条件 & " order by postid limit @开始,@数量", "@开始", (Math.Max(1, 页码) - 1) * AppSettings.AppHelpers.页码单位, "@数量", AppSettings.AppHelpers.页码单位)
         Form1.Label5待发布.Text = "待发布:" & 总数 & "篇"
         Form1.Label5发布博文_分页_标签.Text = "第" & 页码 & "页/共" & AppSettings.AppHelpers.LastPage & "页"
     End Sub

@@ -21,11 +21,22 @@ Module DatabaseHelper
     End Function
 
     ''' <summary>
+    ''' The statement with its parameters, given as name and value pairs ("@名称", 值, ...).
+    ''' </summary>
+    Private Function 命令(ByVal sql As String, ByVal conn As MySqlConnection, ByVal 参数() As Object) As MySqlCommand
+        Dim cmd As New MySqlCommand(sql, conn)
+        For i As Integer = 0 To 参数.Length - 2 Step 2
+            cmd.Parameters.AddWithValue(CStr(参数(i)), 参数(i + 1))
+        Next
+        Return cmd
+    End Function
+
+    ''' <summary>
     ''' Reads the rows of a select into a new table; a bad statement throws to the caller.
     ''' </summary>
-    Public Function GetDataTable(ByVal sql As String) As DataTable
+    Public Function GetDataTable(ByVal sql As String, ByVal ParamArray 参数() As Object) As DataTable
         Dim dt As New DataTable
-        Using conn As New MySqlConnection(OleDbConnectionConString()), da As New MySqlDataAdapter(sql, conn)
+        Using conn As New MySqlConnection(OleDbConnectionConString()), da As New MySqlDataAdapter(命令(sql, conn, 参数))
             da.Fill(dt)
         End Using
         Return dt
@@ -62,8 +73,8 @@ Module DatabaseHelper
     ''' <summary>
     ''' Runs one statement and returns the id of the row an insert made (0 for other statements).
     ''' </summary>
-    Public Function ExecuteSql(ByVal sql As String) As Integer
-        Using conn As New MySqlConnection(OleDbConnectionConString()), cmd As New MySqlCommand(sql, conn)
+    Public Function ExecuteSql(ByVal sql As String, ByVal ParamArray 参数() As Object) As Integer
+        Using conn As New MySqlConnection(OleDbConnectionConString()), cmd As MySqlCommand = 命令(sql, conn, 参数)
             conn.Open()
             cmd.ExecuteNonQuery()
             Return CInt(cmd.LastInsertedId)
@@ -73,9 +84,9 @@ Module DatabaseHelper
     ''' <summary>
     ''' Runs one statement; True on success, False after logging the error.
     ''' </summary>
-    Public Function Execute(ByVal sql As String) As Boolean
+    Public Function Execute(ByVal sql As String, ByVal ParamArray 参数() As Object) As Boolean
         Try
-            ExecuteSql(sql)
+            ExecuteSql(sql, 参数)
             Return True
         Catch ex As Exception
             AppSettings.AppHelpers.LogError(ex.Message & " " & sql)
@@ -114,25 +125,18 @@ Module DatabaseHelper
         Return Execute("delete" & sql)
     End Function
 
-    Public Function ExecuteScalar(ByVal sql As String) As Object
-        Using conn As New MySqlConnection(OleDbConnectionConString()), cmd As New MySqlCommand(sql, conn)
+    Public Function ExecuteScalar(ByVal sql As String, ByVal ParamArray 参数() As Object) As Object
+        Using conn As New MySqlConnection(OleDbConnectionConString()), cmd As MySqlCommand = 命令(sql, conn, 参数)
             conn.Open()
             Return cmd.ExecuteScalar()
         End Using
     End Function
 
     ''' <summary>
-    ''' The text as the inside of a quoted SQL literal: backslashes and single quotes doubled.
-    ''' </summary>
-    Public Function 转义(ByVal text As String) As String
-        Return text.Replace("\", "\\").Replace("'", "''")
-    End Function
-
-    ''' <summary>
     ''' Adds a row with the text and the current time to 日志.
     ''' </summary>
     Public Sub 日志(ByVal text As String)
-        Execute("insert into 日志(内容,时间) values('" & 转义(text) & "',now())")
+        Execute("insert into 日志(内容,时间) values(@内容,now())", "@内容", text)
     End Sub
 
 End Module
