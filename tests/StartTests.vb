@@ -10,6 +10,8 @@ Public Class StartTests
                    DataAccess.DatabaseHelper.ExecuteSql("insert into postlist(biaoqian,biaoti) values('" & 女装 & "','夏季连衣裙推荐')")
                    DataAccess.DatabaseHelper.ExecuteSql("insert into 关键字(名称) values('连衣裙')")
                    File.Delete(Path.Combine(Application.StartupPath, "error.log"))
+                   ' A new start begins on the first page of the queue.
+                   AppSettings.AppHelpers.CurrentPage = 1
                    淘宝客新浪博客群建器.My.MyProject.Forms.Form1 = Nothing
                    Dim f As Form1 = Ui.主窗口()
                    Assert.Empty(Ui.消息)
