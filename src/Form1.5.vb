@@ -82,16 +82,24 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' The 分类id of the group named by the user, or -1 when no group has that name.
+    ''' Asks for the name of the target group and runs the update (with @分类id and @id) for each id;
+    ''' False when there is no id or no group of that name.
     ''' </summary>
-    Private Function 询问分类id(ByVal 提示 As String) As Integer
+    Private Function 转移到分类(ByVal ids As List(Of String), ByVal 未选提示 As String, ByVal 提示 As String, ByVal sql As String) As Boolean
+        If ids.Count = 0 Then
+            MsgBox(未选提示)
+            Return False
+        End If
         Dim 名称 As String = InputBox(提示, "转移").Trim
         Dim dt As DataTable = DatabaseHelper.GetDataTable("select 分类id from 分类 where 分类名称=@分类名称", "@分类名称", 名称)
         If dt.Rows.Count = 0 Then
             If 名称 <> "" Then MsgBox("分类[" & 名称 & "]不存在")
-            Return -1
+            Return False
         End If
-        Return CInt(dt.Rows(0)(0))
+        For Each id As String In ids
+            DatabaseHelper.Execute(sql, "@分类id", dt.Rows(0)(0), "@id", id)
+        Next
+        Return True
     End Function
 
     Private Sub 文章转移ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 文章转移ToolStripMenuItem.Click
@@ -99,16 +107,9 @@ Partial Public Class Form1
         For Each row As DataGridViewRow In DataGridView1发布博文_博文列表.Rows
             If CBool(If(row.Cells(Column1发布博文_确定发布.Index).Value, False)) Then ids.Add(CStr(row.Cells(Column1发布博文_博文id.Index).Value))
         Next
-        If ids.Count = 0 Then
-            MsgBox("请先勾选要转移的博文")
-            Exit Sub
+        If 转移到分类(ids, "请先勾选要转移的博文", "请输入目标分类名称", "update postlist set biaoqian=@分类id where postid=@id") Then
+            BlogHelper.LoadPostPage(AppHelpers.PostSource, AppHelpers.CurrentPage)
         End If
-        Dim id As Integer = 询问分类id("请输入目标分类名称")
-        If id < 0 Then Exit Sub
-        For Each postid As String In ids
-            DatabaseHelper.Execute("update postlist set biaoqian=@分类id where postid=@postid", "@分类id", id, "@postid", postid)
-        Next
-        BlogHelper.LoadPostPage(AppHelpers.PostSource, AppHelpers.CurrentPage)
     End Sub
 
     Private Sub 在文章头添加信息_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1发布博文_在文章头添加信息.Click
@@ -251,16 +252,9 @@ Partial Public Class Form1
         For Each row As DataGridViewRow In DataGridView2帐号.SelectedRows
             ids.Add(row.Cells("帐号id").Value.ToString)
         Next
-        If ids.Count = 0 Then
-            MsgBox("请先选中要转移的帐号")
-            Exit Sub
+        If 转移到分类(ids, "请先选中要转移的帐号", "请输入目标分组名称", "update 帐号信息表 set 分类id=@分类id where 帐号id=@id") Then
+            读取帐号列表()
         End If
-        Dim id As Integer = 询问分类id("请输入目标分组名称")
-        If id < 0 Then Exit Sub
-        For Each 帐号id As String In ids
-            DatabaseHelper.Execute("update 帐号信息表 set 分类id=@分类id where 帐号id=@帐号id", "@分类id", id, "@帐号id", 帐号id)
-        Next
-        读取帐号列表()
     End Sub
 
     Private Sub PictureBox1帐号注册_帐号问号_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1帐号注册_帐号问号.Click
