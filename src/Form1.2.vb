@@ -14,12 +14,11 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub GoToFirstPage(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2发布博文_分页_首页.Click
         Try
-            ' Any exception from the load is swallowed by the empty Catch, so a failed load leaves
-            ' CurrentPage already changed with no message.
+            ' A failed load is shown in a message; CurrentPage is already changed by then.
             AppSettings.AppHelpers.CurrentPage = 1
             BlogPublisher.BlogHelper.LoadPostPage(AppSettings.AppHelpers.PostSource, AppSettings.AppHelpers.CurrentPage)
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub GoToPreviousPage(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2发布博文_分页_上一页.Click
@@ -32,7 +31,7 @@ Partial Public Class Form1
             End If
             BlogPublisher.BlogHelper.LoadPostPage(AppSettings.AppHelpers.PostSource, AppSettings.AppHelpers.CurrentPage)
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -49,7 +48,7 @@ Partial Public Class Form1
             End If
             BlogPublisher.BlogHelper.LoadPostPage(AppSettings.AppHelpers.PostSource, AppSettings.AppHelpers.CurrentPage)
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub GoToLastPage(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2发布博文_博文分页_尾页.Click
@@ -59,7 +58,7 @@ Partial Public Class Form1
             AppSettings.AppHelpers.CurrentPage = AppSettings.AppHelpers.LastPage
             BlogPublisher.BlogHelper.LoadPostPage(AppSettings.AppHelpers.PostSource, AppSettings.AppHelpers.CurrentPage)
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -90,7 +89,7 @@ Partial Public Class Form1
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -126,7 +125,7 @@ Partial Public Class Form1
             AppSettings.AppHelpers.PostPage = 1
             BlogHistory.HistoryPagingHelper.LoadHistoryPage(AppSettings.AppHelpers.SelectedGroupId, 1)
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -140,7 +139,7 @@ Partial Public Class Form1
             End If
             BlogHistory.HistoryPagingHelper.LoadHistoryPage(AppSettings.AppHelpers.SelectedGroupId, AppSettings.AppHelpers.PostPage)
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub ShowNextPostPage(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2历史记录_分页_下一页.Click
@@ -152,7 +151,7 @@ Partial Public Class Form1
             End If
             BlogHistory.HistoryPagingHelper.LoadHistoryPage(AppSettings.AppHelpers.SelectedGroupId, AppSettings.AppHelpers.PostPage)
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub ShowLastPostPage(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2历史记录_分页_最后一页.Click
@@ -160,7 +159,7 @@ Partial Public Class Form1
             AppSettings.AppHelpers.PostPage = AppSettings.AppHelpers.PostLastPage
             BlogHistory.HistoryPagingHelper.LoadHistoryPage(AppSettings.AppHelpers.SelectedGroupId, AppSettings.AppHelpers.PostPage)
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -174,19 +173,20 @@ Partial Public Class Form1
     Private Sub SaveStatCode(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2程序设置_确定添加统计代码.Click
 
         Try
-            Dim conn As New MySqlConnection '连接数据库
-            conn.ConnectionString = DataAccess.DatabaseHelper.OleDbConnectionConString()
-            conn.Open()
-            ' The UPDATE has no WHERE clause, so every row of 最后的 receives the value; the table is
-            ' used as a single settings record.
-            Dim cmd As New MySqlCommand("update 最后的 set 统计代码=@统计代码", conn)
-            ' MySqlConnector binds parameters by name, so the placeholder @统计代码 takes this
-            ' value.
-            cmd.Parameters.AddWithValue("@统计代码", TextBox1程序设置_统计代码.Text.Trim)
-            cmd.ExecuteNonQuery()
-            ' Close is reached only when every earlier step succeeds; the message box then reports
-            ' success.
-            conn.Close()
+            Using conn As New MySqlConnection '连接数据库
+                conn.ConnectionString = DataAccess.DatabaseHelper.OleDbConnectionConString()
+                conn.Open()
+                ' The UPDATE has no WHERE clause, so every row of 最后的 receives the value; the table is
+                ' used as a single settings record.
+                Dim cmd As New MySqlCommand("update 最后的 set 统计代码=@统计代码", conn)
+                ' MySqlConnector binds parameters by name, so the placeholder @统计代码 takes this
+                ' value.
+                cmd.Parameters.AddWithValue("@统计代码", TextBox1程序设置_统计代码.Text.Trim)
+                cmd.ExecuteNonQuery()
+                ' The message box reports success only when every earlier step succeeds; Using
+                ' releases the connection on failure too.
+                conn.Close()
+            End Using
             MsgBox("操作成功")
         Catch ex As Exception
             AppSettings.AppHelpers.LogError(ex.Message.ToString & "在Form1.vb中的Button2程序设置_确定添加统计代码_Click" & ex.StackTrace.ToString)
@@ -204,13 +204,14 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub SaveCustomPostHeader(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2程序设置_自定义博文头部.Click
         Try
-            Dim conn As New MySqlConnection '连接数据库
-            conn.ConnectionString = DataAccess.DatabaseHelper.OleDbConnectionConString()
-            conn.Open()
-            Dim cmd As New MySqlCommand("update 最后的 set 博客的头部=@博客的头部", conn)
-            cmd.Parameters.AddWithValue("@博客的头部", TextBox1程序设置_自定义博文头部.Text.Trim)
-            cmd.ExecuteNonQuery()
-            conn.Close()
+            Using conn As New MySqlConnection '连接数据库
+                conn.ConnectionString = DataAccess.DatabaseHelper.OleDbConnectionConString()
+                conn.Open()
+                Dim cmd As New MySqlCommand("update 最后的 set 博客的头部=@博客的头部", conn)
+                cmd.Parameters.AddWithValue("@博客的头部", TextBox1程序设置_自定义博文头部.Text.Trim)
+                cmd.ExecuteNonQuery()
+                conn.Close()
+            End Using
             MsgBox("操作成功")
         Catch ex As Exception
             AppSettings.AppHelpers.LogError(ex.Message.ToString & "在Form1.vb中的Button2程序设置_自定义博文头部_Click" & ex.StackTrace.ToString)
@@ -222,13 +223,14 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub SaveCustomPostFooter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3程序设置_自定义尾部.Click
         Try
-            Dim conn As New MySqlConnection '连接数据库
-            conn.ConnectionString = DataAccess.DatabaseHelper.OleDbConnectionConString()
-            conn.Open()
-            Dim cmd As New MySqlCommand("update 最后的 set 博客的尾部=@博客的尾部", conn)
-            cmd.Parameters.AddWithValue("@博客的尾部", TextBox4程序设置_自定义尾部.Text.Trim)
-            cmd.ExecuteNonQuery()
-            conn.Close()
+            Using conn As New MySqlConnection '连接数据库
+                conn.ConnectionString = DataAccess.DatabaseHelper.OleDbConnectionConString()
+                conn.Open()
+                Dim cmd As New MySqlCommand("update 最后的 set 博客的尾部=@博客的尾部", conn)
+                cmd.Parameters.AddWithValue("@博客的尾部", TextBox4程序设置_自定义尾部.Text.Trim)
+                cmd.ExecuteNonQuery()
+                conn.Close()
+            End Using
             MsgBox("操作成功")
         Catch ex As Exception
             AppSettings.AppHelpers.LogError(ex.Message.ToString & "在Form1.vb中的Button3程序设置_自定义尾部_Click" & ex.StackTrace.ToString)
@@ -258,8 +260,9 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub PaintConnectionRowNumber(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DataGridView1程序配置_连接关键字.RowPostPaint
         Try
-            Dim sb As New SolidBrush(DataGridView1程序配置_连接关键字.RowHeadersDefaultCellStyle.ForeColor)
-            e.Graphics.DrawString((e.RowIndex + 1).ToString(System.Globalization.CultureInfo.CurrentUICulture), DataGridView1程序配置_连接关键字.DefaultCellStyle.Font, sb, e.RowBounds.Location.X + 20, e.RowBounds.Location.Y + 4)
+            Using sb As New SolidBrush(DataGridView1程序配置_连接关键字.RowHeadersDefaultCellStyle.ForeColor)
+                e.Graphics.DrawString((e.RowIndex + 1).ToString(System.Globalization.CultureInfo.CurrentUICulture), DataGridView1程序配置_连接关键字.DefaultCellStyle.Font, sb, e.RowBounds.Location.X + 20, e.RowBounds.Location.Y + 4)
+            End Using
         Catch ex As Exception
         End Try
     End Sub
@@ -300,7 +303,7 @@ Partial Public Class Form1
                 End If
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -320,7 +323,7 @@ Partial Public Class Form1
                 End If
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -329,7 +332,7 @@ Partial Public Class Form1
 #Region "关键字_关键字"
     ''' <summary>
     ''' Keyword maintenance mirrors the connection-keyword handlers, but failures here are logged
-    ''' instead of silently ignored.
+    ''' instead of shown.
     ''' </summary>
     Private Sub AddKeyword(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem17.Click
         Try
@@ -347,8 +350,9 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub DataGridView1程序设置_关键字_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DataGridView1程序设置_关键字.RowPostPaint
         Try
-            Dim sb As New SolidBrush(DataGridView1程序设置_关键字.RowHeadersDefaultCellStyle.ForeColor)
-            e.Graphics.DrawString((e.RowIndex + 1).ToString(System.Globalization.CultureInfo.CurrentUICulture), DataGridView1程序设置_关键字.DefaultCellStyle.Font, sb, e.RowBounds.Location.X + 20, e.RowBounds.Location.Y + 4)
+            Using sb As New SolidBrush(DataGridView1程序设置_关键字.RowHeadersDefaultCellStyle.ForeColor)
+                e.Graphics.DrawString((e.RowIndex + 1).ToString(System.Globalization.CultureInfo.CurrentUICulture), DataGridView1程序设置_关键字.DefaultCellStyle.Font, sb, e.RowBounds.Location.X + 20, e.RowBounds.Location.Y + 4)
+            End Using
         Catch ex As Exception
             AppSettings.AppHelpers.LogError(ex.Message.ToString & "在Form1.vb中的DataGridView1程序设置_关键字_RowPostPaint" & ex.StackTrace.ToString)
         End Try

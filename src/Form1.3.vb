@@ -489,24 +489,17 @@ Partial Public Class Form1
             If DataGridView1历史记录_博文列表.CurrentRow.Cells("标题").Value.ToString <> "" Then
 
 
-                ' This collects every non-empty title on the current page into one quoted IN list.
-                ' Single quotes are doubled for the SQL literal, so the titles A and O'B become
-                ' in('A','O''B').
-                Dim 所有标题$ = ""
+                ' Every record with a title on the current page is deleted by its own id, so records
+                ' of other pages or groups that share a title stay.
                 For i As Integer = 0 To DataGridView1历史记录_博文列表.RowCount - 1
                     If DataGridView1历史记录_博文列表.Rows(i).Cells("标题").Value.ToString <> "" Then
 
 
-                        If i = 0 Then
-                            所有标题 += DataGridView1历史记录_博文列表.Rows(i).Cells("标题").Value.ToString.Replace("'", "''")
-                        Else
-                            所有标题 += "','" + DataGridView1历史记录_博文列表.Rows(i).Cells("标题").Value.ToString.Replace("'", "''")
-                        End If
+                        DatabaseHelper.ExecuteSql("delete from DW_历史记录 where id=@id", "@id", DataGridView1历史记录_博文列表.Rows(i).Cells("id").Value)
                     End If
 
                 Next
 
-                DatabaseHelper.ExecuteSql("delete from DW_历史记录 where 融合id in(select id from DW_博主 where 标题 in('" & 所有标题 & "'))")
                 ' After the delete, the total is recounted, the group tree is rebuilt, and page 1
                 ' of the selected group is loaded. This is needed because the rows of the current
                 ' page no longer exist.

@@ -80,9 +80,9 @@ Partial Public Class Form1
             cook = cook.Replace("#y", DateAndTime.Now.Year)
             cook = cook.Replace("#mon", DateAndTime.Now.ToString("MMM", System.Globalization.CultureInfo.InvariantCulture))
             cook = cook.Replace("#d", DateAndTime.Now.Day)
-            cook = cook.Replace("#d", DateAndTime.Now.Hour & "" & DateAndTime.Now.AddMinutes(5).Minute & "" & DateAndTime.Now.Second)
+            cook = cook.Replace("#S", DateAndTime.Now.Hour & "" & DateAndTime.Now.AddMinutes(5).Minute & "" & DateAndTime.Now.Second)
             For Each ck As Cookie In responseCookies
-                InternetSetCookie("http://" & ck.Domain.ToString, ck.Name.ToString(), ck.Value.ToString & "" & cook)
+                InternetSetCookie("http://" & ck.Domain.ToString, ck.Name.ToString(), ck.Value.ToString & "; " & cook)
 
             Next
 
@@ -110,6 +110,7 @@ Partial Public Class Form1
 
                 End If
             Else
+                res6.Close()
                 Return False
 
 
@@ -117,6 +118,9 @@ Partial Public Class Form1
 
         Catch ex As Exception
             Return False
+        Finally
+            ' The response is released on every path, also when reading it throws.
+            If res5 IsNot Nothing Then res5.Close()
         End Try
     End Function
 
@@ -138,14 +142,15 @@ Partial Public Class Form1
 
             req.CookieContainer = cookieJar
             req.CookieContainer.Add(Me._cookies)
-            Dim res As HttpWebResponse = DirectCast(req.GetResponse(), HttpWebResponse)
-            Dim s As Stream = res.GetResponseStream()
+            Using res As HttpWebResponse = DirectCast(req.GetResponse(), HttpWebResponse)
+                Dim s As Stream = res.GetResponseStream()
 
-            Dim sr As StreamReader = New StreamReader(res.GetResponseStream(), System.Text.Encoding.GetEncoding("gb2312"))
-            Dim html As String = sr.ReadToEnd()
-            html3 = html
+                Dim sr As StreamReader = New StreamReader(res.GetResponseStream(), System.Text.Encoding.GetEncoding("gb2312"))
+                Dim html As String = sr.ReadToEnd()
+                html3 = html
 
-            s.Close()
+                s.Close()
+            End Using
 
         Catch ex As Exception
             html3 = ""
@@ -169,24 +174,25 @@ Partial Public Class Form1
 
             req.CookieContainer = cookieJar
             req.CookieContainer.Add(Me._cookies)
-            Dim res As HttpWebResponse = DirectCast(req.GetResponse(), HttpWebResponse)
-            Dim s As Stream = res.GetResponseStream()
+            Using res As HttpWebResponse = DirectCast(req.GetResponse(), HttpWebResponse)
+                Dim s As Stream = res.GetResponseStream()
 
-            Dim sr As StreamReader = New StreamReader(res.GetResponseStream(), System.Text.Encoding.GetEncoding("gb2312"))
-            Dim html As String = sr.ReadToEnd()
-            html3 = html
-            ' When this text is present, the URL is logged, and the page is still returned to the
-            ' caller.
-            If html3.Contains("到期了") Then
-
-
-                ' Invoke runs AppendLog on the UI thread and blocks until it finishes, so this
-                ' method can be called from a worker thread.
-                Me.Invoke(New AppendLogDelegate(AddressOf AppendLog), "" & strUrl & "")
-            End If
+                Dim sr As StreamReader = New StreamReader(res.GetResponseStream(), System.Text.Encoding.GetEncoding("gb2312"))
+                Dim html As String = sr.ReadToEnd()
+                html3 = html
+                ' When this text is present, the URL is logged, and the page is still returned to the
+                ' caller.
+                If html3.Contains("到期了") Then
 
 
-            s.Close()
+                    ' Invoke runs AppendLog on the UI thread and blocks until it finishes, so this
+                    ' method can be called from a worker thread.
+                    Me.Invoke(New AppendLogDelegate(AddressOf AppendLog), "" & strUrl & "")
+                End If
+
+
+                s.Close()
+            End Using
 
         Catch ex As Exception
             ' An empty result is how callers learn that the fetch failed.

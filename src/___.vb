@@ -38,7 +38,7 @@ Public Class 关键字
                 Me.Close()
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -63,7 +63,7 @@ Public Class 添加产品
                 End If
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -30,7 +30,7 @@ Public Class 添加博文
     '保存博文    
     Private Sub Button2确定保存_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2确定保存.Click
         ' Every failure, including database errors and a missing category selection, is caught
-        ' here and dropped without a message, so nothing is saved.
+        ' here and shown in a message.
         Try
 
             If TextBox1标题.Text.Trim() = "" Then
@@ -49,23 +49,24 @@ Public Class 添加博文
                 End If
                 ' Single quotes in the text fields are doubled so they stay inside the SQL
                 ' literals. If no category is selected, the cast yields Nothing and the
-                ' ZhuanhuanLeimuID call throws, which the outer Catch swallows.
+                ' ZhuanhuanLeimuID call throws, which the outer Catch reports.
                 Dim AddArclistSql As String = ("insert into postlist(biaoqian,biaoti,tag,diaoyongguanjianzi) values('" & CType(ComboBox1分类.SelectedItem, AppHelpers.CategoryItem).ZhuanhuanLeimuID() & "','" & TextBox1标题.Text.Trim().Replace("'", "''") & "','" & TextBox2tag.Text.Trim().Replace("'", "''") & "','" & TextBox1调用关键字.Text.Trim().Replace("'", "''") & "')")
                 '添加博文
                 Dim infoid As Integer = DatabaseHelper.ExecuteSql(AddArclistSql)
                 ' The body goes into postinfo under the id returned by ExecuteSql, which links it
                 ' to the new postlist row. MySqlConnector binds parameters by name, so each
                 ' AddWithValue call names its placeholder.
-                Dim myoleconn As New MySqlConnector.MySqlConnection '新建连接
-                myoleconn.ConnectionString = DatabaseHelper.DBConstr() '连接字符串
-                myoleconn.Open() '打开连接
-                Dim myoledbcmd As New MySqlConnector.MySqlCommand("insert into postinfo(infoid,neirong) values(@infoid,@neirong)", myoleconn)
-                myoledbcmd.Parameters.AddWithValue("@infoid", infoid) '博文id
-                ' Only the markup between <body> and </body> of the editor's document is stored,
-                ' not the whole page.
-                myoledbcmd.Parameters.AddWithValue("@neirong", AppHelpers.Return_InnerContent(HtmlEditor1.HTML, "<body>", "</body>", 2)) '内容
-                myoledbcmd.ExecuteNonQuery() '执行
-                myoleconn.Close() '关闭连接
+                Using myoleconn As New MySqlConnector.MySqlConnection '新建连接
+                    myoleconn.ConnectionString = DatabaseHelper.DBConstr() '连接字符串
+                    myoleconn.Open() '打开连接
+                    Dim myoledbcmd As New MySqlConnector.MySqlCommand("insert into postinfo(infoid,neirong) values(@infoid,@neirong)", myoleconn)
+                    myoledbcmd.Parameters.AddWithValue("@infoid", infoid) '博文id
+                    ' Only the markup between <body> and </body> of the editor's document is stored,
+                    ' not the whole page.
+                    myoledbcmd.Parameters.AddWithValue("@neirong", AppHelpers.Return_InnerContent(HtmlEditor1.HTML, "<body>", "</body>", 2)) '内容
+                    myoledbcmd.ExecuteNonQuery() '执行
+                    myoleconn.Close() '关闭连接
+                End Using
                 MsgBox("添加成功！")
                 Try
                     ' After an add, the title and tag are cleared but the category and keyword are
@@ -82,13 +83,14 @@ Public Class 添加博文
                 ' both tables must share that id.
                 Dim AddArclistSql As String = ("update postlist set biaoqian='" & CType(ComboBox1分类.SelectedItem, AppHelpers.CategoryItem).ZhuanhuanLeimuID() & "',biaoti='" & TextBox1标题.Text.Trim().Replace("'", "''") & "',tag='" & TextBox2tag.Text.Trim().Replace("'", "''") & "',diaoyongguanjianzi='" & TextBox1调用关键字.Text.Trim().Replace("'", "''") & "' where postid=" & 博文id)
                 DatabaseHelper.ExecuteSql(AddArclistSql) '执行sql语句
-                Dim myoleconn As New MySqlConnector.MySqlConnection '新建连接
-                myoleconn.ConnectionString = DatabaseHelper.DBConstr() '连接字符串
-                myoleconn.Open() '打开连接
-                Dim myoledbcmd As New MySqlConnector.MySqlCommand("update postinfo set neirong=@neirong where infoid=" & 博文id, myoleconn)
-                myoledbcmd.Parameters.AddWithValue("@neirong", AppHelpers.Return_InnerContent(HtmlEditor1.HTML, "<body>", "</body>", 2)) '内容
-                myoledbcmd.ExecuteNonQuery() '执行
-                myoleconn.Close() '关闭连接
+                Using myoleconn As New MySqlConnector.MySqlConnection '新建连接
+                    myoleconn.ConnectionString = DatabaseHelper.DBConstr() '连接字符串
+                    myoleconn.Open() '打开连接
+                    Dim myoledbcmd As New MySqlConnector.MySqlCommand("update postinfo set neirong=@neirong where infoid=" & 博文id, myoleconn)
+                    myoledbcmd.Parameters.AddWithValue("@neirong", AppHelpers.Return_InnerContent(HtmlEditor1.HTML, "<body>", "</body>", 2)) '内容
+                    myoledbcmd.ExecuteNonQuery() '执行
+                    myoleconn.Close() '关闭连接
+                End Using
                 MsgBox("修改成功！")
 
                 ' Only edit mode closes the form. Add mode stays open for the next post.
@@ -97,6 +99,7 @@ Public Class 添加博文
 
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -112,12 +115,12 @@ Public Class 添加博文
     '自动获取标题tag
     Private Sub Button1获取标题Tag_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1获取标题Tag.Click
         Try
-            PictureBox1.Visible = True
             If TextBox1标题.Text.Trim() = "" Then
                 MsgBox("请输入标题！")
                 TextBox1标题.Focus()
                 Exit Sub
             End If
+            PictureBox1.Visible = True
             ' The lookup runs on a 100 ms one-shot timer, so this click handler returns before the
             ' network request starts.
             Timertag.Interval = 100
@@ -166,6 +169,7 @@ Public Class 添加博文
             End If
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -198,9 +202,10 @@ Public Class 添加博文
                 Next
             End If
             TextBox2tag.Text = taglist
-            ' This line is reached only when the request and parsing succeed.
             PictureBox1.Visible = False
         Catch ex As Exception
+            ' A failed lookup hides the busy picture too.
+            PictureBox1.Visible = False
         End Try
     End Sub
 

@@ -78,7 +78,7 @@ Public Class 添加帐号
                 End If
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 End Class

@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Loads 留言\name.txt under the startup folder into the text box and shows its line count. Saving
-''' overwrites that file with the trimmed text and closes the window. Errors in either step are
-''' swallowed silently.
+''' overwrites that file with the trimmed text and closes the window. An error in either step is
+''' shown in a message.
 ''' </summary>
 Public Class 留言管理
 
@@ -20,6 +20,7 @@ Public Class 留言管理
             ' Blank lines are counted too. If the read fails, the label keeps its designer text.
             Label1.Text = "总计用户昵称：" & RichTextBox1.Lines.Length & "个"
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 

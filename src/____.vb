@@ -39,7 +39,7 @@ Public Class 分类管理
             DataGridView1.AutoGenerateColumns = False
             读取分类()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -89,8 +89,8 @@ Public Class 分类管理
             ' The deletes run only on Yes; the id enters the SQL text as an integer.
             If MsgBox("删除将附带删除此分类下的所有帐号，以及帐号下的所有文章！" & vbNewLine & "确定要删除么？", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "警告") = MsgBoxResult.Yes Then
                 DatabaseHelper.操作数据库("delete from 分类 where 分类id=" & i分类id)
-                DatabaseHelper.操作数据库("delete from 帐号信息表 where 分类id=" & i分类id)
                 Dim dtb As DataTable = DatabaseHelper.查询数据库信息("select * from 帐号信息表 where 分类id=" & i分类id)
+                DatabaseHelper.操作数据库("delete from 帐号信息表 where 分类id=" & i分类id)
                 If dtb.Rows.Count > 0 Then
                     For Each drr As DataRow In dtb.Rows
                         ' Each account's 帐号名称 value is joined into the SQL in quotes.
@@ -101,7 +101,7 @@ Public Class 分类管理
                 读取分类()
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -37,24 +37,25 @@ Public Class 连接关键字
                 Exit Sub
             End If
             If Not 是否修改 Then
-                DataAccess.DatabaseHelper.insert("insert into 连接的关键字 set 名称='" & 转义SQL(TextBox1关键字.Text.Trim) & "',连接地址='" & 转义SQL(TextBox2连接地址.Text.Trim) & "',添加时间=now()")
-                ' Clearing both boxes lets the next pair be typed without reopening the dialog.
-                TextBox1关键字.Text = ""
-                TextBox2连接地址.Text = ""
-                AppSettings.AppHelpers.提示更新("添加成功", TextBox1关键字)
+                ' A failed insert keeps both boxes and shows no success.
+                If DataAccess.DatabaseHelper.insert("insert into 连接的关键字 set 名称='" & 转义SQL(TextBox1关键字.Text.Trim) & "',连接地址='" & 转义SQL(TextBox2连接地址.Text.Trim) & "',添加时间=now()") Then
+                    ' Clearing both boxes lets the next pair be typed without reopening the dialog.
+                    TextBox1关键字.Text = ""
+                    TextBox2连接地址.Text = ""
+                    AppSettings.AppHelpers.提示更新("添加成功", TextBox1关键字)
+                End If
             Else
-                Dim dt As Data.DataTable = DataAccess.DatabaseHelper.select("select 名称 from 连接的关键字 where 名称='" & 转义SQL(TextBox1关键字.Text.Trim) & "'")
-                ' Any existing row with this name stops the update before it is sent.
+                Dim dt As Data.DataTable = DataAccess.DatabaseHelper.select("select 名称 from 连接的关键字 where 名称='" & 转义SQL(TextBox1关键字.Text.Trim) & "' and 连接关键字id<>" & 连接关键字id)
+                ' Any other row with this name stops the update before it is sent.
                 If dt.Rows.Count > 0 Then
                     MsgBox("已经存在此标签！")
                     TextBox1关键字.Focus()
                     Exit Sub
                 End If
-                DataAccess.DatabaseHelper.insert("update 连接的关键字 set 名称='" & 转义SQL(TextBox1关键字.Text.Trim) & "',连接地址='" & 转义SQL(TextBox2连接地址.Text.Trim) & "' where 连接关键字id=" & 连接关键字id)
-                Me.Close()
+                If DataAccess.DatabaseHelper.insert("update 连接的关键字 set 名称='" & 转义SQL(TextBox1关键字.Text.Trim) & "',连接地址='" & 转义SQL(TextBox2连接地址.Text.Trim) & "' where 连接关键字id=" & 连接关键字id) Then Me.Close()
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -16,8 +16,8 @@ Public Class 管理伪原创
     End Sub
 
     ''' <summary>
-    ''' If the write throws, the empty catch hides it: no message appears and the window stays open
-    ''' with the edits still in the box.
+    ''' If the write throws, its message is shown and the window stays open with the edits still in
+    ''' the box.
     ''' </summary>
     Private Sub Button1保存退出_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1保存退出.Click
         Try
@@ -29,7 +29,7 @@ Public Class 管理伪原创
             MsgBox(NativeLoading.PayloadLoader.DecryptPayloadString(121484))
             Me.Close()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 

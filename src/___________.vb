@@ -18,7 +18,7 @@ Public Class 发布博文_添加修改分类
 
     ''' <summary>
     ''' Shared by every level of the recursive list fill and reset to 0 after each top-level
-    ''' category, so its value becomes the indent level passed to the next child level.
+    ''' category; the indent level passed to a child level is its parent's level plus one.
     ''' </summary>
     Private 子类名称累加 As Integer = 0
     ''' <summary>
@@ -100,7 +100,7 @@ Public Class 发布博文_添加修改分类
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -119,6 +119,9 @@ Public Class 发布博文_添加修改分类
             dr = dt.Select("所属id=0")
             Dim ii As Integer
             For ii = 0 To dr.Length - 1
+                ' In edit mode the category itself is left out, and with it its subcategories: none
+                ' of them can be its parent.
+                If 是否修改 And CInt(dr(ii)("id")) = Me.分类id Then Continue For
                 Me.ComboBox1所属分类.Items.Add(New AppSettings.AppHelpers.CategoryItem(dr(ii)("分类名称").ToString(), dr(ii)("id").ToString()))
                 添加分类到下来列表(CInt(dr(ii)("id").ToString()), CInt(dr(ii)("所属id").ToString()), 0, dt)
                 子类名称累加 = 0
@@ -174,8 +177,9 @@ Public Class 发布博文_添加修改分类
                 Next
                 Dim ii As Integer
                 For ii = 0 To dr.Length - 1
+                    If 是否修改 And CInt(dr(ii)("id")) = Me.分类id Then Continue For
                     Me.ComboBox1所属分类.Items.Add(New AppSettings.AppHelpers.CategoryItem(二 + "---" + dr(ii)("分类名称").ToString(), dr(ii)("id").ToString()))
-                    添加分类到下来列表(CInt(dr(ii)("id").ToString()), CInt(dr(ii)("所属id")), 子类名称累加, 分类dt)
+                    添加分类到下来列表(CInt(dr(ii)("id").ToString()), CInt(dr(ii)("所属id")), 子分类 + 1, 分类dt)
                 Next
             End If
         Catch ex As Exception

@@ -141,6 +141,12 @@ Public Class AccountTests
                                                         End Sub
                    f.ToolStripMenuItem5.PerformClick()
                    Assert.True(已关闭)
+                   ' A group cannot be put under itself or one of its own subgroups.
+                   Dim 上级 As String() = Nothing
+                   Ui.对话框(GetType(发布博文_添加修改分类)) = Sub(d) 上级 = CType(d, 发布博文_添加修改分类).ComboBox1所属分类.Items.Cast(Of Object).Select(Function(i) i.ToString).ToArray()
+                   树.SelectedNode = 树.Nodes(0).Nodes(0)
+                   f.ToolStripMenuItem5.PerformClick()
+                   Assert.Equal({"根目录", "凉'鞋"}, 上级)
                    Assert.Equal("凉'鞋", 树.Nodes(0).Nodes(2).Text)
                    Dim 凉鞋 As Integer = CInt(树.Nodes(0).Nodes(2).Tag)
                    新帐号("a1", CInt(女装))

@@ -31,9 +31,9 @@ Public Class HistoryTests
                    Dim A, B As Integer
                    Dim f As Form1 = 历史窗口(A, B)
                    双击分组(f, f.TreeView1历史记录_分组.Nodes(0).Nodes(1))
-                   Assert.Equal({"5:标题50", "共5条/20条", "/共1页"}, {首标题(f), f.Label5历史记录_分页_统计.Text, f.Label5历史记录_分页_分页统计.Text})
+                   Assert.Equal({"5:标题50", "共5条/20条", "第1页/共1页"}, {首标题(f), f.Label5历史记录_分页_统计.Text, f.Label5历史记录_分页_分页统计.Text})
                    双击分组(f, f.TreeView1历史记录_分组.Nodes(0))
-                   Assert.Equal({"20:标题50", "共50条/20条", "/共3页"}, {首标题(f), f.Label5历史记录_分页_统计.Text, f.Label5历史记录_分页_分页统计.Text})
+                   Assert.Equal({"20:标题50", "共50条/20条", "第1页/共3页"}, {首标题(f), f.Label5历史记录_分页_统计.Text, f.Label5历史记录_分页_分页统计.Text})
                    双击分组(f, f.TreeView1历史记录_分组.Nodes.Add("没有分组"))
                    Assert.Equal({"请先选中分组"}, Ui.消息.ToArray())
                End Sub)
@@ -92,9 +92,12 @@ Public Class HistoryTests
                    f.删除选中ToolStripMenuItem.PerformClick()
                    Assert.Equal("20:标题44", 首标题(f))
                    Assert.Equal("0", Db.值("select count(*) from DW_历史记录 where blogurl like '%blog_45.html'"))
+                   ' A record of the other group whose title stands on this page too stays.
+                   Dim 同名 As Integer = DataAccess.DatabaseHelper.ExecuteSql("insert into DW_博主(标题) values('标题40')")
+                   DataAccess.DatabaseHelper.ExecuteSql("insert into DW_历史记录(融合id,分类id) values(" & 同名 & "," & B & ")")
                    f.删除本页ToolStripMenuItem.PerformClick()
-                   Assert.Equal({"29", "20:标题24"}, {Db.值("select count(*) from DW_历史记录"), 首标题(f)})
-                   Assert.Equal(29, AppSettings.AppHelpers.TotalPostCount)
+                   Assert.Equal({"30", "20:标题24"}, {Db.值("select count(*) from DW_历史记录"), 首标题(f)})
+                   Assert.Equal(30, AppSettings.AppHelpers.TotalPostCount)
                End Sub)
     End Sub
 End Class

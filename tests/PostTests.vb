@@ -97,6 +97,33 @@ Public Class PostTests
     End Sub
 
     <Fact>
+    Public Sub FailedSavesOfAPostAnAccountAndTheWordListAreReported()
+        Ui.Run(Sub()
+                   Dim f As Form1 = 发布窗口()
+                   Ui.对话框(GetType(添加博文)) = Sub(d)
+                                                  Dim p As 添加博文 = d
+                                                  p.TextBox1标题.Text = "没有分类的博文"
+                                                  p.HtmlEditor1.HTML = "<body>内容</body>"
+                                                  p.Button2确定保存.PerformClick()
+                                              End Sub
+                   f.Button2发布博文_添加博文.PerformClick()
+                   Ui.对话框(GetType(添加帐号)) = Sub(d)
+                                                  Dim a As 添加帐号 = d
+                                                  a.TextBox1帐号名称.Text = "blogger01"
+                                                  a.TextBox1帐号密码.Text = "secret01"
+                                                  a.Button1确定添加.PerformClick()
+                                              End Sub
+                   f.TabControl1.SelectedTab = f.TabPage2帐号注册
+                   f.Button2帐号注册_手工添加帐号.PerformClick()
+                   Ui.对话框(GetType(管理伪原创)) = Sub(d) CType(d, 管理伪原创).Button1保存退出.PerformClick()
+                   Ui.单击(f.Label5发布博文_管理智能伪原创)
+                   Assert.Equal(3, Ui.消息.Count)
+                   Assert.Contains("121454", Ui.消息(2))
+                   Assert.Equal("00", Db.值("select count(*) from postlist") & Db.值("select count(*) from 帐号信息表"))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub OptionsUncheckWhenTheirTextIsMissingAndShutdownIsConfirmed()
         Ui.Run(Sub()
                    Dim f As Form1 = 发布窗口()

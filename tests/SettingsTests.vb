@@ -55,6 +55,16 @@ Public Class SettingsTests
                    f.添加连接关键字ToolStripMenuItem.PerformClick()
                    Assert.True(仍开着)
                    Assert.Equal("淘宝 http://www.taobao.com/,天猫 http://www.tmall.com/", Db.值("select group_concat(concat(名称,' ',连接地址) order by 连接关键字id) from 连接的关键字"))
+                   ' Editing keeps the name and changes the address; another pair's name is refused.
+                   Dim 编辑 As New 连接关键字 With {.是否修改 = True, .连接关键字id = CInt(Db.值("select min(连接关键字id) from 连接的关键字")), .Keyword = "淘宝", .地址 = "http://www.taobao.com/"}
+                   编辑.Show()
+                   编辑.TextBox1关键字.Text = "天猫"
+                   编辑.Button1确定保存.PerformClick()
+                   编辑.TextBox1关键字.Text = "淘宝"
+                   编辑.TextBox2连接地址.Text = "http://s.taobao.com/"
+                   编辑.Button1确定保存.PerformClick()
+                   Assert.Equal({"已经存在此标签！"}, Ui.消息.ToArray())
+                   Assert.Equal("淘宝 http://s.taobao.com/,天猫 http://www.tmall.com/", Db.值("select group_concat(concat(名称,' ',连接地址) order by 连接关键字id) from 连接的关键字"))
                End Sub)
     End Sub
 

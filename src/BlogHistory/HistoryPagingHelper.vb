@@ -72,8 +72,9 @@ Module HistoryPagingHelper
 
             Form1.Label5历史记录_分页_统计.Text = "共" & SQL条数.Rows.Count & "条/" & AppSettings.AppHelpers.页码单位 & "条"
 
-            ' Overwrites the label set earlier with only the page total.
-            Form1.Label5历史记录_分页_分页统计.Text = "/共" & AppSettings.AppHelpers.PostLastPage & "页"
+            ' Sets the label again with the recounted page total; the first load, page 0, shows
+            ' page 1.
+            Form1.Label5历史记录_分页_分页统计.Text = "第" & Math.Max(页码, 1) & "页/共" & AppSettings.AppHelpers.PostLastPage & "页"
         End If
 
 
