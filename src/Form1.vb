@@ -80,7 +80,7 @@ Partial Public Class Form1
             cook = cook.Replace("#y", DateAndTime.Now.Year)
             cook = cook.Replace("#mon", DateAndTime.Now.ToString("MMM", System.Globalization.CultureInfo.InvariantCulture))
             cook = cook.Replace("#d", DateAndTime.Now.Day)
-            cook = cook.Replace("#S", DateAndTime.Now.Hour & "" & DateAndTime.Now.AddMinutes(5).Minute & "" & DateAndTime.Now.Second)
+            cook = cook.Replace("#d", DateAndTime.Now.Hour & "" & DateAndTime.Now.AddMinutes(5).Minute & "" & DateAndTime.Now.Second)
             For Each ck As Cookie In responseCookies
                 InternetSetCookie("http://" & ck.Domain.ToString, ck.Name.ToString(), ck.Value.ToString & "; " & cook)
 
