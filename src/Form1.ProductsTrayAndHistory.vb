@@ -125,7 +125,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' This empties 产品列表 completely, then wipes the goodsimg folder and creates it again empty.
     ''' </summary>
-    Private Sub OnClearCacheClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 全部清空产品ToolStripMenuItem.Click
+    Private Sub OnClearAllProductsClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 全部清空产品ToolStripMenuItem.Click
 
 
         Try
@@ -227,7 +227,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub OnReservedClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1定时关机.Tick
+    Private Sub OnShutdownTimerTick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1定时关机.Tick
 
 
         Try
@@ -395,7 +395,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub OnOpenBlogClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 查看百度收录ToolStripMenuItem1.Click
+    Private Sub OnSearchBaiduByTitleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 查看百度收录ToolStripMenuItem1.Click
 
         Try
 
@@ -426,7 +426,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub OnOpenBlogWithReplacedTextClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 网址查看百度收录ToolStripMenuItem.Click
+    Private Sub OnSearchBaiduByAddressClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 网址查看百度收录ToolStripMenuItem.Click
         Try
 
 
@@ -519,7 +519,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub OnOpenBlogFromCellsClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 在IEToolStripMenuItem.Click
+    Private Sub OnOpenInBrowserClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 在IEToolStripMenuItem.Click
 
 
         Try
@@ -546,7 +546,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub OnBrowseBlogClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 在程序打开ToolStripMenuItem.Click
+    Private Sub OnOpenInProgramClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 在程序打开ToolStripMenuItem.Click
 
         Try
 

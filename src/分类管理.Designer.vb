@@ -34,9 +34,9 @@ Partial Class 分类管理
         Me.Column1文章数量 = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.Column1创建时间 = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.添加帐号ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.删除选中帐号ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.删除选中帐号ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.添加分类ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.修改选中分类ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.删除选中分类ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.Button2删除选中分类 = New System.Windows.Forms.Button
         Me.Button2修改选中分类 = New System.Windows.Forms.Button
         Me.GroupBox1.SuspendLayout()
@@ -123,30 +123,30 @@ Partial Class 分类管理
         '
         'ContextMenuStrip1
         '
-        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.添加帐号ToolStripMenuItem, Me.删除选中帐号ToolStripMenuItem, Me.删除选中帐号ToolStripMenuItem1})
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.添加分类ToolStripMenuItem, Me.修改选中分类ToolStripMenuItem, Me.删除选中分类ToolStripMenuItem})
         Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
         Me.ContextMenuStrip1.Size = New System.Drawing.Size(149, 70)
         '
-        '添加帐号ToolStripMenuItem
+        '添加分类ToolStripMenuItem
         '
-        Me.添加帐号ToolStripMenuItem.Image = CType(resources.GetObject("添加帐号ToolStripMenuItem.Image"), System.Drawing.Image)
-        Me.添加帐号ToolStripMenuItem.Name = "添加帐号ToolStripMenuItem"
-        Me.添加帐号ToolStripMenuItem.Size = New System.Drawing.Size(148, 22)
-        Me.添加帐号ToolStripMenuItem.Text = "添加分类(&E)"
+        Me.添加分类ToolStripMenuItem.Image = CType(resources.GetObject("添加分类ToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.添加分类ToolStripMenuItem.Name = "添加分类ToolStripMenuItem"
+        Me.添加分类ToolStripMenuItem.Size = New System.Drawing.Size(148, 22)
+        Me.添加分类ToolStripMenuItem.Text = "添加分类(&E)"
         '
-        '删除选中帐号ToolStripMenuItem
+        '修改选中分类ToolStripMenuItem
         '
-        Me.删除选中帐号ToolStripMenuItem.Image = CType(resources.GetObject("删除选中帐号ToolStripMenuItem.Image"), System.Drawing.Image)
-        Me.删除选中帐号ToolStripMenuItem.Name = "删除选中帐号ToolStripMenuItem"
-        Me.删除选中帐号ToolStripMenuItem.Size = New System.Drawing.Size(148, 22)
-        Me.删除选中帐号ToolStripMenuItem.Text = "修改选中分类(&R)"
+        Me.修改选中分类ToolStripMenuItem.Image = CType(resources.GetObject("修改选中分类ToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.修改选中分类ToolStripMenuItem.Name = "修改选中分类ToolStripMenuItem"
+        Me.修改选中分类ToolStripMenuItem.Size = New System.Drawing.Size(148, 22)
+        Me.修改选中分类ToolStripMenuItem.Text = "修改选中分类(&R)"
         '
-        '删除选中帐号ToolStripMenuItem1
+        '删除选中分类ToolStripMenuItem
         '
-        Me.删除选中帐号ToolStripMenuItem1.Image = CType(resources.GetObject("删除选中帐号ToolStripMenuItem1.Image"), System.Drawing.Image)
-        Me.删除选中帐号ToolStripMenuItem1.Name = "删除选中帐号ToolStripMenuItem1"
-        Me.删除选中帐号ToolStripMenuItem1.Size = New System.Drawing.Size(148, 22)
-        Me.删除选中帐号ToolStripMenuItem1.Text = "删除选中分类(&D)"
+        Me.删除选中分类ToolStripMenuItem.Image = CType(resources.GetObject("删除选中分类ToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.删除选中分类ToolStripMenuItem.Name = "删除选中分类ToolStripMenuItem"
+        Me.删除选中分类ToolStripMenuItem.Size = New System.Drawing.Size(148, 22)
+        Me.删除选中分类ToolStripMenuItem.Text = "删除选中分类(&D)"
         '
         'Button2删除选中分类
         '
@@ -199,9 +199,9 @@ Partial Class 分类管理
     Friend WithEvents Button2删除选中分类 As System.Windows.Forms.Button
     Friend WithEvents Button2修改选中分类 As System.Windows.Forms.Button
     Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents 添加帐号ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents 删除选中帐号ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents 删除选中帐号ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 添加分类ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 修改选中分类ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 删除选中分类ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Column1分类id As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column1分类名称 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column1帐号数量 As System.Windows.Forms.DataGridViewTextBoxColumn

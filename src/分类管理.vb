@@ -55,7 +55,7 @@ Public Class 分类管理
         End Try
     End Sub
 
-    Private Sub 添加帐号ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 添加帐号ToolStripMenuItem.Click
+    Private Sub 添加分类ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 添加分类ToolStripMenuItem.Click
         ' The context menu items reuse the button handlers and pass Nothing, which those handlers
         ' never read.
         Button1添加分类_Click(Nothing, Nothing)
@@ -78,7 +78,7 @@ Public Class 分类管理
         End Try
     End Sub
 
-    Private Sub 删除选中帐号ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 删除选中帐号ToolStripMenuItem.Click
+    Private Sub 修改选中分类ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 修改选中分类ToolStripMenuItem.Click
         Button2修改选中分类_Click(Nothing, Nothing)
     End Sub
 
@@ -105,7 +105,7 @@ Public Class 分类管理
         End Try
     End Sub
 
-    Private Sub 删除选中帐号ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 删除选中帐号ToolStripMenuItem1.Click
+    Private Sub 删除选中分类ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 删除选中分类ToolStripMenuItem.Click
         Button2删除选中分类_Click(Nothing, Nothing)
     End Sub
 

@@ -26,7 +26,7 @@ Public Class 发布博文_添加修改分类
     ''' is restored afterwards.
     ''' </summary>
     Private Sub 发布博文_添加修改分类_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Call 添加分类到下来列表()
+        Call 添加分类到下拉列表()
         If 是否修改 Then
             '分类名称改为原来
             Me.TextBox1.Text = 分类名称
@@ -69,7 +69,7 @@ Public Class 发布博文_添加修改分类
                         AppSettings.AppHelpers.ToolTip1.IsBalloon = True
                         AppSettings.AppHelpers.ToolTip1.SetToolTip(Me.TextBox1, "添加分类成功：")
                         AppSettings.AppHelpers.ToolTip1.Show("添加分类成功：", Me.TextBox1, 1000)
-                        添加分类到下来列表()
+                        添加分类到下拉列表()
                         '从新加载下拉列表
                         Me.TextBox1.Text = ""
                         ' The form stays open after an add so more categories can be entered; the
@@ -104,7 +104,7 @@ Public Class 发布博文_添加修改分类
         End Try
     End Sub
 
-    Private Sub 添加分类到下来列表()
+    Private Sub 添加分类到下拉列表()
         Try
             '添加内容到下拉列表框
             Me.ComboBox1所属分类.Items.Clear()
@@ -123,7 +123,7 @@ Public Class 发布博文_添加修改分类
                 ' of them can be its parent.
                 If 是否修改 And CInt(dr(ii)("id")) = Me.分类id Then Continue For
                 Me.ComboBox1所属分类.Items.Add(New AppSettings.AppHelpers.CategoryItem(dr(ii)("分类名称").ToString(), dr(ii)("id").ToString()))
-                添加分类到下来列表(CInt(dr(ii)("id").ToString()), CInt(dr(ii)("所属id").ToString()), 0, dt)
+                添加分类到下拉列表(CInt(dr(ii)("id").ToString()), CInt(dr(ii)("所属id").ToString()), 0, dt)
                 子类名称累加 = 0
             Next
             If Me.分类id = 0 Then
@@ -162,7 +162,7 @@ Public Class 发布博文_添加修改分类
     ''' 1 and adds "---B" with no indent. The call for B finds C, raises the counter to 2 and adds
     ''' one indent block plus "---C". The call for C finds nothing.
     ''' </summary>
-    Private Sub 添加分类到下来列表(ByVal id As Integer, ByVal 所属id As Integer, ByVal 子分类 As Integer, ByVal 分类dt As DataTable)
+    Private Sub 添加分类到下拉列表(ByVal id As Integer, ByVal 所属id As Integer, ByVal 子分类 As Integer, ByVal 分类dt As DataTable)
         Try
             Dim dr As DataRow()
             dr = 分类dt.Select("所属id=" & id.ToString())
@@ -179,7 +179,7 @@ Public Class 发布博文_添加修改分类
                 For ii = 0 To dr.Length - 1
                     If 是否修改 And CInt(dr(ii)("id")) = Me.分类id Then Continue For
                     Me.ComboBox1所属分类.Items.Add(New AppSettings.AppHelpers.CategoryItem(二 + "---" + dr(ii)("分类名称").ToString(), dr(ii)("id").ToString()))
-                    添加分类到下来列表(CInt(dr(ii)("id").ToString()), CInt(dr(ii)("所属id")), 子分类 + 1, 分类dt)
+                    添加分类到下拉列表(CInt(dr(ii)("id").ToString()), CInt(dr(ii)("所属id")), 子分类 + 1, 分类dt)
                 Next
             End If
         Catch ex As Exception

@@ -37,7 +37,7 @@ Public Class 管理伪原创
     ''' A missing or unreadable file lands in the empty catch, leaving the box empty and Label1
     ''' showing its designer text.
     ''' </summary>
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub 管理伪原创_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Me.RichTextBox1.Text = My.Computer.FileSystem.ReadAllText(Application.StartupPath & NativeLoading.PayloadLoader.DecryptPayloadString(121496))
             ' Label1 joins two fixed strings around the number of lines; an empty file gives a
