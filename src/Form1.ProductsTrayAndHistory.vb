@@ -33,8 +33,8 @@ Partial Public Class Form1
 
         Try
 
-            Dim aa As New 从搜索引擎抓取关键字
-            aa.ShowDialog()
+            Dim f As New 从搜索引擎抓取关键字
+            f.ShowDialog()
             SettingsLoader.LoadKeywords()
 
 
@@ -56,12 +56,12 @@ Partial Public Class Form1
 
 
         Try
-            Dim aa As New 添加产品
-            aa.修改 = True
+            Dim f As New 添加产品
+            f.修改 = True
             ' If the grid has no rows, CurrentRow is Nothing. Reading Cells on it then throws, and
             ' the Catch below shows the error.
-            aa.产品id = DataGridView1程序设置_产品管理.CurrentRow.Cells("id").Value.ToString
-            aa.ShowDialog()
+            f.产品id = DataGridView1程序设置_产品管理.CurrentRow.Cells("id").Value.ToString
+            f.ShowDialog()
 
             ' The product list is reloaded after the dialog closes, whichever way the dialog was
             ' closed.
@@ -162,9 +162,9 @@ Partial Public Class Form1
         Try
 
 
-            Dim aa As New 添加产品
+            Dim f As New 添加产品
 
-            aa.ShowDialog()
+            f.ShowDialog()
             SettingsLoader.LoadProducts()
         Catch ex As Exception
 
@@ -183,9 +183,9 @@ Partial Public Class Form1
         Try
 
 
-            Dim aa As New 从淘宝导入
+            Dim f As New 从淘宝导入
 
-            aa.ShowDialog()
+            f.ShowDialog()
             SettingsLoader.LoadProducts()
         Catch ex As Exception
 
@@ -413,9 +413,9 @@ Partial Public Class Form1
                 ' The trimmed title is URL-encoded as GB2312 to match ie=gb2312 in the query. For
                 ' example, the title "a b" is sent as a+b.
                 Dim encStr As String = HttpUtility.UrlEncode(DataGridView1历史记录_博文列表.CurrentRow.Cells("标题").Value.ToString.Trim, System.Text.Encoding.GetEncoding("gb2312"))
-                Dim myin As String = "http://www.baidu.com/s?ie=gb2312&oe=gb2312&tn=baiduhome_pg&wd=" & encStr & ""
+                Dim searchUrl As String = "http://www.baidu.com/s?ie=gb2312&oe=gb2312&tn=baiduhome_pg&wd=" & encStr
 
-                prc.StartInfo.Arguments = myin
+                prc.StartInfo.Arguments = searchUrl
                 prc.Start()
 
             End If
@@ -439,9 +439,9 @@ Partial Public Class Form1
 
                 Dim encStr As String = DataGridView1历史记录_博文列表.CurrentRow.Cells("网址").Value.ToString.Replace("http://", "").Replace("/", "%2F")
 
-                Dim myin As String = "http://www.baidu.com/s?ie=gb2312&oe=gb2312&wd=" & encStr & ""
+                Dim searchUrl As String = "http://www.baidu.com/s?ie=gb2312&oe=gb2312&wd=" & encStr
 
-                prc.StartInfo.Arguments = myin
+                prc.StartInfo.Arguments = searchUrl
                 prc.Start()
 
             End If
@@ -531,8 +531,7 @@ Partial Public Class Form1
                 Dim prc As New Process
 
                 prc.StartInfo.FileName = AppHelpers.浏览器位置bind()
-                Dim myin As String = DataGridView1历史记录_博文列表.CurrentRow.Cells(5).Value.ToString
-                prc.StartInfo.Arguments = myin
+                prc.StartInfo.Arguments = DataGridView1历史记录_博文列表.CurrentRow.Cells(5).Value.ToString
                 prc.Start()
             Else
                 MsgBox("无数据")

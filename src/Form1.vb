@@ -41,7 +41,7 @@ Partial Public Class Form1
     ''' </summary>
     Function SendLogin测试(ByVal loginUrl As String, ByVal postData As String, ByVal user As String) As Boolean
 
-        Dim res5 As HttpWebResponse = Nothing
+        Dim loginResponse As HttpWebResponse = Nothing
         Dim responseCookies As CookieCollection = Nothing
         ' The form body is encoded as GB2312, the same encoding used to decode replies. Its byte
         ' count becomes ContentLength.
@@ -65,44 +65,43 @@ Partial Public Class Form1
             requestStream.Write(postBytes, 0, postBytes.Length)
             requestStream.Close()
 
-            res5 = _currentRequest.GetResponse()
+            loginResponse = _currentRequest.GetResponse()
 
             ' Replaces the response's cookie list with everything the container now holds for the
             ' login URL, including cookies the server set during this request.
-            res5.Cookies = _currentRequest.CookieContainer.GetCookies(_currentRequest.RequestUri)
-            Dim c5 As CookieCollection = res5.Cookies
+            loginResponse.Cookies = _currentRequest.CookieContainer.GetCookies(_currentRequest.RequestUri)
 
             Dim cookieHeader = _currentRequest.CookieContainer.GetCookieHeader(_currentRequest.RequestUri)
-            responseCookies = c5
+            responseCookies = loginResponse.Cookies
             ' Suffix appended to each cookie value. The placeholders are filled from the current
             ' clock, and the expires attribute makes the browser keep the cookie past the session.
-            Dim cook As String = "k=v; domain=.sina.cn; path=/; expires=Mon, #y @#mon #d 11:1#S:50 GMT"
-            cook = cook.Replace("#y", DateAndTime.Now.Year)
-            cook = cook.Replace("#mon", DateAndTime.Now.ToString("MMM", System.Globalization.CultureInfo.InvariantCulture))
-            cook = cook.Replace("#d", DateAndTime.Now.Day)
-            cook = cook.Replace("#d", DateAndTime.Now.Hour & "" & DateAndTime.Now.AddMinutes(5).Minute & "" & DateAndTime.Now.Second)
+            Dim cookieSuffix As String = "k=v; domain=.sina.cn; path=/; expires=Mon, #y @#mon #d 11:1#S:50 GMT"
+            cookieSuffix = cookieSuffix.Replace("#y", DateAndTime.Now.Year)
+            cookieSuffix = cookieSuffix.Replace("#mon", DateAndTime.Now.ToString("MMM", System.Globalization.CultureInfo.InvariantCulture))
+            cookieSuffix = cookieSuffix.Replace("#d", DateAndTime.Now.Day)
+            cookieSuffix = cookieSuffix.Replace("#d", DateAndTime.Now.Hour & "" & DateAndTime.Now.AddMinutes(5).Minute & "" & DateAndTime.Now.Second)
             For Each ck As Cookie In responseCookies
-                InternetSetCookie("http://" & ck.Domain.ToString, ck.Name.ToString(), ck.Value.ToString & "; " & cook)
+                InternetSetCookie("http://" & ck.Domain, ck.Name, ck.Value & "; " & cookieSuffix)
 
             Next
 
             ' Second GetResponse on the same request. Its body is what gets checked for the
             ' marker.
-            Dim res6 As HttpWebResponse = _currentRequest.GetResponse()
-            If res6.StatusCode = HttpStatusCode.OK Then
-                Dim sr66 = New StreamReader(res6.GetResponseStream(), System.Text.Encoding.GetEncoding("gb2312"))
-                Dim str66 = sr66.ReadToEnd()
+            Dim pageResponse As HttpWebResponse = _currentRequest.GetResponse()
+            If pageResponse.StatusCode = HttpStatusCode.OK Then
+                Dim reader = New StreamReader(pageResponse.GetResponseStream(), System.Text.Encoding.GetEncoding("gb2312"))
+                Dim page = reader.ReadToEnd()
 
-                sr66.Close()
+                reader.Close()
                 requestStream.Close()
-                res6.Close()
+                pageResponse.Close()
 
                 ' The marker must appear after index 0. A match at the very start of the page
                 ' counts as failure.
-                If str66.IndexOf("地址不存在") > 0 Then
+                If page.IndexOf("地址不存在") > 0 Then
 
 
-                    Me._cookies = res6.Cookies
+                    Me._cookies = pageResponse.Cookies
 
                     SendLogin测试 = True
                 Else
@@ -110,7 +109,7 @@ Partial Public Class Form1
 
                 End If
             Else
-                res6.Close()
+                pageResponse.Close()
                 Return False
 
 
@@ -120,7 +119,7 @@ Partial Public Class Form1
             Return False
         Finally
             ' The response is released on every path, also when reading it throws.
-            If res5 IsNot Nothing Then res5.Close()
+            If loginResponse IsNot Nothing Then loginResponse.Close()
         End Try
     End Function
 
@@ -130,7 +129,7 @@ Partial Public Class Form1
     ''' </summary>
     Function GetModel(ByVal strUrl As String) As String
 
-        Dim html3 As String = Nothing
+        Dim page As String = Nothing
         Try
 
             Dim cookieJar As CookieContainer = New CookieContainer()
@@ -146,16 +145,15 @@ Partial Public Class Form1
                 Dim s As Stream = res.GetResponseStream()
 
                 Dim sr As StreamReader = New StreamReader(res.GetResponseStream(), System.Text.Encoding.GetEncoding("gb2312"))
-                Dim html As String = sr.ReadToEnd()
-                html3 = html
+                page = sr.ReadToEnd()
 
                 s.Close()
             End Using
 
         Catch ex As Exception
-            html3 = ""
+            page = ""
         End Try
-        Return html3
+        Return page
     End Function
 
     ''' <summary>

@@ -166,19 +166,19 @@ Public Class 发布博文_添加修改分类
         Try
             Dim dr As DataRow()
             dr = 分类dt.Select("所属id=" & id.ToString())
-            Dim 二 As String = ""
+            Dim 缩进 As String = ""
             If dr.Length > 0 Then
 
                 子类名称累加 = 子类名称累加 + 1
 
                 ' Each level of 子分类 adds three full-width spaces before the "---" marker.
                 For i As Integer = 1 To 子分类
-                    二 += "　　　"
+                    缩进 += "　　　"
                 Next
                 Dim ii As Integer
                 For ii = 0 To dr.Length - 1
                     If 是否修改 And CInt(dr(ii)("id")) = Me.分类id Then Continue For
-                    Me.ComboBox1所属分类.Items.Add(New AppSettings.AppHelpers.CategoryItem(二 + "---" + dr(ii)("分类名称").ToString(), dr(ii)("id").ToString()))
+                    Me.ComboBox1所属分类.Items.Add(New AppSettings.AppHelpers.CategoryItem(缩进 + "---" + dr(ii)("分类名称").ToString(), dr(ii)("id").ToString()))
                     添加分类到下拉列表(CInt(dr(ii)("id").ToString()), CInt(dr(ii)("所属id")), 子分类 + 1, 分类dt)
                 Next
             End If

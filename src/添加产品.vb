@@ -89,16 +89,16 @@ Public Class 添加产品
             If Me.修改 = True And Me.产品id <> "" Then
                 ' Rows(0) expects a matching row; if none exists, the exception is caught and the
                 ' fields stay blank.
-                Dim dt1 As DataTable = DataAccess.DatabaseHelper.提取("select * from 产品列表 where id=" & Val(Me.产品id))
-                Me.TextBox1产品名称.Text = dt1.Rows(0).Item("名称")
-                Me.TextBox2单价.Text = dt1.Rows(0).Item("单价")
-                Me.TextBox3优惠单价.Text = dt1.Rows(0).Item("优惠")
-                Me.TextBox4产品图片地址.Text = dt1.Rows(0).Item("图片")
-                Me.TextBox1产品购买地址.Text = dt1.Rows(0).Item("购买地址")
+                Dim dt As DataTable = DataAccess.DatabaseHelper.提取("select * from 产品列表 where id=" & Val(Me.产品id))
+                Me.TextBox1产品名称.Text = dt.Rows(0).Item("名称")
+                Me.TextBox2单价.Text = dt.Rows(0).Item("单价")
+                Me.TextBox3优惠单价.Text = dt.Rows(0).Item("优惠")
+                Me.TextBox4产品图片地址.Text = dt.Rows(0).Item("图片")
+                Me.TextBox1产品购买地址.Text = dt.Rows(0).Item("购买地址")
                 Me.Button1确定添加.Text = "确定修改"
                 ' WaitOnLoad is set on this picture box, so loading the image blocks until it
                 ' finishes.
-                Me.PictureBox1修改产品图片.ImageLocation = dt1.Rows(0).Item("图片")
+                Me.PictureBox1修改产品图片.ImageLocation = dt.Rows(0).Item("图片")
                 Me.PictureBox1修改产品图片.Visible = True
             End If
         Catch ex As Exception

@@ -56,16 +56,16 @@ Public Class 添加博文
                 ' The body goes into postinfo under the id returned by ExecuteSql, which links it
                 ' to the new postlist row. MySqlConnector binds parameters by name, so each
                 ' AddWithValue call names its placeholder.
-                Using myoleconn As New MySqlConnector.MySqlConnection '新建连接
-                    myoleconn.ConnectionString = DatabaseHelper.DBConstr() '连接字符串
-                    myoleconn.Open() '打开连接
-                    Dim myoledbcmd As New MySqlConnector.MySqlCommand("insert into postinfo(infoid,neirong) values(@infoid,@neirong)", myoleconn)
-                    myoledbcmd.Parameters.AddWithValue("@infoid", infoid) '博文id
+                Using conn As New MySqlConnector.MySqlConnection '新建连接
+                    conn.ConnectionString = DatabaseHelper.DBConstr() '连接字符串
+                    conn.Open() '打开连接
+                    Dim cmd As New MySqlConnector.MySqlCommand("insert into postinfo(infoid,neirong) values(@infoid,@neirong)", conn)
+                    cmd.Parameters.AddWithValue("@infoid", infoid) '博文id
                     ' Only the markup between <body> and </body> of the editor's document is stored,
                     ' not the whole page.
-                    myoledbcmd.Parameters.AddWithValue("@neirong", AppHelpers.Return_InnerContent(HtmlEditor1.HTML, "<body>", "</body>", 2)) '内容
-                    myoledbcmd.ExecuteNonQuery() '执行
-                    myoleconn.Close() '关闭连接
+                    cmd.Parameters.AddWithValue("@neirong", AppHelpers.Return_InnerContent(HtmlEditor1.HTML, "<body>", "</body>", 2)) '内容
+                    cmd.ExecuteNonQuery() '执行
+                    conn.Close() '关闭连接
                 End Using
                 MsgBox("添加成功！")
                 Try
@@ -81,15 +81,15 @@ Public Class 添加博文
             Else '修改博文
                 ' The same 博文id is matched against postid in postlist and infoid in postinfo, so
                 ' both tables must share that id.
-                Dim AddArclistSql As String = ("update postlist set biaoqian='" & CType(ComboBox1分类.SelectedItem, AppHelpers.CategoryItem).ZhuanhuanLeimuID() & "',biaoti='" & TextBox1标题.Text.Trim().Replace("'", "''") & "',tag='" & TextBox2tag.Text.Trim().Replace("'", "''") & "',diaoyongguanjianzi='" & TextBox1调用关键字.Text.Trim().Replace("'", "''") & "' where postid=" & 博文id)
-                DatabaseHelper.ExecuteSql(AddArclistSql) '执行sql语句
-                Using myoleconn As New MySqlConnector.MySqlConnection '新建连接
-                    myoleconn.ConnectionString = DatabaseHelper.DBConstr() '连接字符串
-                    myoleconn.Open() '打开连接
-                    Dim myoledbcmd As New MySqlConnector.MySqlCommand("update postinfo set neirong=@neirong where infoid=" & 博文id, myoleconn)
-                    myoledbcmd.Parameters.AddWithValue("@neirong", AppHelpers.Return_InnerContent(HtmlEditor1.HTML, "<body>", "</body>", 2)) '内容
-                    myoledbcmd.ExecuteNonQuery() '执行
-                    myoleconn.Close() '关闭连接
+                Dim UpdateArclistSql As String = ("update postlist set biaoqian='" & CType(ComboBox1分类.SelectedItem, AppHelpers.CategoryItem).ZhuanhuanLeimuID() & "',biaoti='" & TextBox1标题.Text.Trim().Replace("'", "''") & "',tag='" & TextBox2tag.Text.Trim().Replace("'", "''") & "',diaoyongguanjianzi='" & TextBox1调用关键字.Text.Trim().Replace("'", "''") & "' where postid=" & 博文id)
+                DatabaseHelper.ExecuteSql(UpdateArclistSql) '执行sql语句
+                Using conn As New MySqlConnector.MySqlConnection '新建连接
+                    conn.ConnectionString = DatabaseHelper.DBConstr() '连接字符串
+                    conn.Open() '打开连接
+                    Dim cmd As New MySqlConnector.MySqlCommand("update postinfo set neirong=@neirong where infoid=" & 博文id, conn)
+                    cmd.Parameters.AddWithValue("@neirong", AppHelpers.Return_InnerContent(HtmlEditor1.HTML, "<body>", "</body>", 2)) '内容
+                    cmd.ExecuteNonQuery() '执行
+                    conn.Close() '关闭连接
                 End Using
                 MsgBox("修改成功！")
 

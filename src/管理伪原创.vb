@@ -57,50 +57,50 @@ Namespace Global.BlogToolUi
 ''' </summary>
 Module SettingsLoader
     Public Sub LoadStatsCodeSettings()
-        Dim d1 As DataTable = DataAccess.DatabaseHelper.GetDataTable(NativeLoading.PayloadLoader.DecryptPayloadString(120882))
+        Dim dt As DataTable = DataAccess.DatabaseHelper.GetDataTable(NativeLoading.PayloadLoader.DecryptPayloadString(120882))
         ' Only the first row is read; with no rows the three text boxes keep whatever text they
         ' already had.
-        If d1.Rows.Count > 0 Then
-            My.Forms.Form1.TextBox1程序设置_统计代码.Text = d1.Rows(0)(NativeLoading.PayloadLoader.DecryptPayloadString(120934)).ToString
-            My.Forms.Form1.TextBox1程序设置_自定义博文头部.Text = d1.Rows(0)(NativeLoading.PayloadLoader.DecryptPayloadString(120946)).ToString
-            My.Forms.Form1.TextBox4程序设置_自定义尾部.Text = d1.Rows(0)(NativeLoading.PayloadLoader.DecryptPayloadString(120960)).ToString
+        If dt.Rows.Count > 0 Then
+            My.Forms.Form1.TextBox1程序设置_统计代码.Text = dt.Rows(0)(NativeLoading.PayloadLoader.DecryptPayloadString(120934)).ToString
+            My.Forms.Form1.TextBox1程序设置_自定义博文头部.Text = dt.Rows(0)(NativeLoading.PayloadLoader.DecryptPayloadString(120946)).ToString
+            My.Forms.Form1.TextBox4程序设置_自定义尾部.Text = dt.Rows(0)(NativeLoading.PayloadLoader.DecryptPayloadString(120960)).ToString
         End If
     End Sub
     Public Sub LoadConnectionKeywords()
         ' Unbinding first means an empty result leaves the grid blank instead of showing stale
         ' rows; columns are mapped by DataPropertyName before the table is bound.
         My.Forms.Form1.DataGridView1程序配置_连接关键字.DataSource = Nothing
-        Dim d1 As DataTable = DataAccess.DatabaseHelper.GetDataTable(NativeLoading.PayloadLoader.DecryptPayloadString(120974))
-        If d1.Rows.Count > 0 Then
+        Dim dt As DataTable = DataAccess.DatabaseHelper.GetDataTable(NativeLoading.PayloadLoader.DecryptPayloadString(120974))
+        If dt.Rows.Count > 0 Then
             My.Forms.Form1.Column1程序设置_连接关键字_id.DataPropertyName = NativeLoading.PayloadLoader.DecryptPayloadString(121024)
             My.Forms.Form1.Column1程序设置_连接关键字_关键字.DataPropertyName = NativeLoading.PayloadLoader.DecryptPayloadString(121032)
             My.Forms.Form1.Column1程序设置_连接关键字_地址.DataPropertyName = NativeLoading.PayloadLoader.DecryptPayloadString(121040)
             My.Forms.Form1.Column1程序设置_连接关键字_使用次数.DataPropertyName = NativeLoading.PayloadLoader.DecryptPayloadString(121048)
-            My.Forms.Form1.DataGridView1程序配置_连接关键字.DataSource = d1
+            My.Forms.Form1.DataGridView1程序配置_连接关键字.DataSource = dt
         End If
     End Sub
     Public Sub LoadKeywords()
         ' Same order as the link keywords: unbind, query, map columns, then bind only when rows
         ' exist.
         My.Forms.Form1.DataGridView1程序设置_关键字.DataSource = Nothing
-        Dim d1 As DataTable = DataAccess.DatabaseHelper.GetDataTable(NativeLoading.PayloadLoader.DecryptPayloadString(121060))
-        If d1.Rows.Count > 0 Then
+        Dim dt As DataTable = DataAccess.DatabaseHelper.GetDataTable(NativeLoading.PayloadLoader.DecryptPayloadString(121060))
+        If dt.Rows.Count > 0 Then
             My.Forms.Form1.Column1程序设置_关键字_id.DataPropertyName = NativeLoading.PayloadLoader.DecryptPayloadString(121106)
             My.Forms.Form1.Column1程序设置_关键字_关键字.DataPropertyName = NativeLoading.PayloadLoader.DecryptPayloadString(121114)
             My.Forms.Form1.Column1程序设置_关键字_使用次数.DataPropertyName = NativeLoading.PayloadLoader.DecryptPayloadString(121122)
-            My.Forms.Form1.DataGridView1程序设置_关键字.DataSource = d1
+            My.Forms.Form1.DataGridView1程序设置_关键字.DataSource = dt
         End If
     End Sub
     Public Sub LoadProducts()
         My.Forms.Form1.DataGridView1程序设置_产品管理.DataSource = Nothing
-        Dim d1 As DataTable = DataAccess.DatabaseHelper.GetTable(NativeLoading.PayloadLoader.DecryptPayloadString(121134))
-        If d1.Rows.Count > 0 Then
+        Dim dt As DataTable = DataAccess.DatabaseHelper.GetTable(NativeLoading.PayloadLoader.DecryptPayloadString(121134))
+        If dt.Rows.Count > 0 Then
             My.Forms.Form1.Column1程序设置_产品管理_id.DataPropertyName = NativeLoading.PayloadLoader.DecryptPayloadString(121208)
             My.Forms.Form1.Column1程序设置_产品管理_名称.DataPropertyName = NativeLoading.PayloadLoader.DecryptPayloadString(121216)
             My.Forms.Form1.Column1程序设置_产品管理_购买地址.DataPropertyName = NativeLoading.PayloadLoader.DecryptPayloadString(121228)
             My.Forms.Form1.Column1程序设置_产品管理_使用次数.DataPropertyName = NativeLoading.PayloadLoader.DecryptPayloadString(121240)
             My.Forms.Form1.Column1程序设置_产品管理_图片地址.DataPropertyName = NativeLoading.PayloadLoader.DecryptPayloadString(121252)
-            My.Forms.Form1.DataGridView1程序设置_产品管理.DataSource = d1
+            My.Forms.Form1.DataGridView1程序设置_产品管理.DataSource = dt
         End If
     End Sub
 

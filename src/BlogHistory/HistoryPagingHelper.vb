@@ -6,15 +6,15 @@ Module HistoryPagingHelper
     ''' Clears the grid, builds a filter string, reads one page of joined history and blog rows,
     ''' binds it, then recomputes the page total only while PostLastPage is 1 or less.
     ''' </summary>
-    Sub LoadHistoryPage(ByVal 历史记录ID As Integer, ByVal 页码 As Integer)
+    Sub LoadHistoryPage(ByVal 分类id As Integer, ByVal 页码 As Integer)
         ' The grid is rebound below only when rows come back, so an empty result leaves the grid
         ' blank.
         Form1.DataGridView1历史记录_博文列表.DataSource = Nothing '清空内存
         Dim 条件 As String = ""
 
         ' A zero or negative ID adds no group filter.
-        If 历史记录ID > 0 Then
-            条件 += " and A.分类id=" & 历史记录ID
+        If 分类id > 0 Then
+            条件 += " and A.分类id=" & 分类id
         End If
 
         If 页码 <= 1 Then
