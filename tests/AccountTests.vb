@@ -1,4 +1,4 @@
-''' <summary>Issue 5: the 帐号注册 tab, the group tree and account grid, 分类管理, 添加帐号, 帐号管理.</summary>
+''' <summary>The 帐号注册 tab, the group tree and account grid, 分类管理, 添加帐号, 帐号管理.</summary>
 Public Class AccountTests
 
     Private Shared Function 新分组(ByVal 名称 As String, Optional ByVal 所属id As Integer = 0) As Integer

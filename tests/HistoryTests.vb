@@ -1,4 +1,4 @@
-''' <summary>Issue 7: the 历史记录 tab over DW_历史记录 joined to DW_博主.</summary>
+''' <summary>The 历史记录 tab over DW_历史记录 joined to DW_博主.</summary>
 Public Class HistoryTests
 
     ''' <summary>45 records in group A, then 5 in group B; the history tree refilled.</summary>

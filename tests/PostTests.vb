@@ -1,4 +1,4 @@
-''' <summary>Issue 6: the 博文发布 tab.</summary>
+''' <summary>The 博文发布 tab.</summary>
 Public Class PostTests
 
     Private Shared Function 发布窗口() As Form1

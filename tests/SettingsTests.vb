@@ -1,4 +1,4 @@
-''' <summary>Issue 4: the 程序设置 tab.</summary>
+''' <summary>The 程序设置 tab.</summary>
 Public Class SettingsTests
 
     Private Shared Function 设置窗口() As Form1

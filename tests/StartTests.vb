@@ -1,4 +1,4 @@
-''' <summary>Issues 2 and 11: the main window opens filled from the database; the data layer's rules.</summary>
+''' <summary>The main window opens filled from the database; the data layer's rules.</summary>
 Public Class StartTests
 
     <Fact>

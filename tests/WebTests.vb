@@ -1,4 +1,4 @@
-''' <summary>Issue 3: Form1's page and login calls, answered by the web stand-in.</summary>
+''' <summary>Form1's page and login calls, answered by the web stand-in.</summary>
 Public Class WebTests
 
     <Fact>

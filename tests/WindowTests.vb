@@ -1,4 +1,4 @@
-''' <summary>Issue 8: the window, the tray, the help menu and the small dialogs.</summary>
+''' <summary>The window, the tray, the help menu and the small dialogs.</summary>
 Public Class WindowTests
 
     <Fact>
