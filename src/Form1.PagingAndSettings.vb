@@ -174,7 +174,7 @@ Partial Public Class Form1
 
         Try
             Using conn As New MySqlConnection '连接数据库
-                conn.ConnectionString = DataAccess.DatabaseHelper.OleDbConnectionConString()
+                conn.ConnectionString = DataAccess.DatabaseHelper.ConnectionString()
                 conn.Open()
                 ' The UPDATE has no WHERE clause, so every row of 最后的 receives the value; the table is
                 ' used as a single settings record.
@@ -189,7 +189,7 @@ Partial Public Class Form1
             End Using
             MsgBox("操作成功")
         Catch ex As Exception
-            AppSettings.AppHelpers.LogError(ex.Message.ToString & "在Form1.vb中的Button2程序设置_确定添加统计代码_Click" & ex.StackTrace.ToString)
+            AppSettings.AppHelpers.LogError(ex.Message & "在Form1.vb中的Button2程序设置_确定添加统计代码_Click" & ex.StackTrace)
         End Try
     End Sub
 
@@ -205,7 +205,7 @@ Partial Public Class Form1
     Private Sub SaveCustomPostHeader(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2程序设置_自定义博文头部.Click
         Try
             Using conn As New MySqlConnection '连接数据库
-                conn.ConnectionString = DataAccess.DatabaseHelper.OleDbConnectionConString()
+                conn.ConnectionString = DataAccess.DatabaseHelper.ConnectionString()
                 conn.Open()
                 Dim cmd As New MySqlCommand("update 最后的 set 博客的头部=@博客的头部", conn)
                 cmd.Parameters.AddWithValue("@博客的头部", TextBox1程序设置_自定义博文头部.Text.Trim)
@@ -214,7 +214,7 @@ Partial Public Class Form1
             End Using
             MsgBox("操作成功")
         Catch ex As Exception
-            AppSettings.AppHelpers.LogError(ex.Message.ToString & "在Form1.vb中的Button2程序设置_自定义博文头部_Click" & ex.StackTrace.ToString)
+            AppSettings.AppHelpers.LogError(ex.Message & "在Form1.vb中的Button2程序设置_自定义博文头部_Click" & ex.StackTrace)
         End Try
     End Sub
 
@@ -224,7 +224,7 @@ Partial Public Class Form1
     Private Sub SaveCustomPostFooter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3程序设置_自定义尾部.Click
         Try
             Using conn As New MySqlConnection '连接数据库
-                conn.ConnectionString = DataAccess.DatabaseHelper.OleDbConnectionConString()
+                conn.ConnectionString = DataAccess.DatabaseHelper.ConnectionString()
                 conn.Open()
                 Dim cmd As New MySqlCommand("update 最后的 set 博客的尾部=@博客的尾部", conn)
                 cmd.Parameters.AddWithValue("@博客的尾部", TextBox4程序设置_自定义尾部.Text.Trim)
@@ -233,7 +233,7 @@ Partial Public Class Form1
             End Using
             MsgBox("操作成功")
         Catch ex As Exception
-            AppSettings.AppHelpers.LogError(ex.Message.ToString & "在Form1.vb中的Button3程序设置_自定义尾部_Click" & ex.StackTrace.ToString)
+            AppSettings.AppHelpers.LogError(ex.Message & "在Form1.vb中的Button3程序设置_自定义尾部_Click" & ex.StackTrace)
         End Try
     End Sub
 #End Region
@@ -340,7 +340,7 @@ Partial Public Class Form1
             f.ShowDialog()
             BlogToolUi.SettingsLoader.LoadKeywords()
         Catch ex As Exception
-            AppSettings.AppHelpers.LogError(ex.Message.ToString & "在Form1.vb中的ToolStripMenuItem17_Click" & ex.StackTrace.ToString)
+            AppSettings.AppHelpers.LogError(ex.Message & "在Form1.vb中的ToolStripMenuItem17_Click" & ex.StackTrace)
         End Try
     End Sub
 
@@ -354,7 +354,7 @@ Partial Public Class Form1
                 e.Graphics.DrawString((e.RowIndex + 1).ToString(System.Globalization.CultureInfo.CurrentUICulture), DataGridView1程序设置_关键字.DefaultCellStyle.Font, sb, e.RowBounds.Location.X + 20, e.RowBounds.Location.Y + 4)
             End Using
         Catch ex As Exception
-            AppSettings.AppHelpers.LogError(ex.Message.ToString & "在Form1.vb中的DataGridView1程序设置_关键字_RowPostPaint" & ex.StackTrace.ToString)
+            AppSettings.AppHelpers.LogError(ex.Message & "在Form1.vb中的DataGridView1程序设置_关键字_RowPostPaint" & ex.StackTrace)
         End Try
     End Sub
 
@@ -369,7 +369,7 @@ Partial Public Class Form1
             f.ShowDialog()
             BlogToolUi.SettingsLoader.LoadKeywords()
         Catch ex As Exception
-            AppSettings.AppHelpers.LogError(ex.Message.ToString & "在Form1.vb中的ToolStripMenuItem18_Click" & ex.StackTrace.ToString)
+            AppSettings.AppHelpers.LogError(ex.Message & "在Form1.vb中的ToolStripMenuItem18_Click" & ex.StackTrace)
         End Try
     End Sub
     Private Sub DeleteKeyword(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem19.Click
@@ -382,7 +382,7 @@ Partial Public Class Form1
                 End If
             End If
         Catch ex As Exception
-            AppSettings.AppHelpers.LogError(ex.Message.ToString & "在Form1.vb中的ToolStripMenuItem19_Click" & ex.StackTrace.ToString)
+            AppSettings.AppHelpers.LogError(ex.Message & "在Form1.vb中的ToolStripMenuItem19_Click" & ex.StackTrace)
         End Try
     End Sub
 
@@ -400,7 +400,7 @@ Partial Public Class Form1
                 End If
             End If
         Catch ex As Exception
-            AppSettings.AppHelpers.LogError(ex.Message.ToString & "在Form1.vb中的ToolStripMenuItem20_Click" & ex.StackTrace.ToString)
+            AppSettings.AppHelpers.LogError(ex.Message & "在Form1.vb中的ToolStripMenuItem20_Click" & ex.StackTrace)
         End Try
     End Sub
 

@@ -46,7 +46,7 @@ Partial Public Class Form1
                 ListBox2空闲时漫游博客地址.Items.AddRange(File.ReadAllLines(文件))
             End If
         Catch ex As Exception
-            AppHelpers.msgbox(ex.Message.ToString & vbCrLf & ex.StackTrace.ToString)
+            AppHelpers.msgbox(ex.Message & vbCrLf & ex.StackTrace)
         End Try
     End Sub
 
@@ -274,7 +274,7 @@ Partial Public Class Form1
     Private Sub TextBox1程序设置_自定义图片地址_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1程序设置_自定义图片地址.KeyPress
         If e.KeyChar <> ChrW(Keys.Enter) Then Exit Sub
         Try
-            Dim conn As New MySqlConnector.MySqlConnection(DatabaseHelper.OleDbConnectionConString())
+            Dim conn As New MySqlConnector.MySqlConnection(DatabaseHelper.ConnectionString())
             conn.Open()
             Dim cmd As New MySqlConnector.MySqlCommand("update 最后的 set 自定义图片地址=@自定义图片地址", conn)
             cmd.Parameters.AddWithValue("@自定义图片地址", TextBox1程序设置_自定义图片地址.Text.Trim)
@@ -282,7 +282,7 @@ Partial Public Class Form1
             conn.Close()
             MsgBox("操作成功")
         Catch ex As Exception
-            AppHelpers.LogError(ex.Message.ToString & "在Form1.vb中的TextBox1程序设置_自定义图片地址_KeyPress" & ex.StackTrace.ToString)
+            AppHelpers.LogError(ex.Message & "在Form1.vb中的TextBox1程序设置_自定义图片地址_KeyPress" & ex.StackTrace)
         End Try
     End Sub
 #End Region

@@ -42,7 +42,7 @@ Partial Public Class Form1
 
             ' Every handler with a message box in its Catch reports the message and stack trace
             ' through AppHelpers.msgbox, so no exception escapes to the message loop.
-            AppHelpers.msgbox(ex.Message.ToString & vbCrLf & ex.StackTrace.ToString)
+            AppHelpers.msgbox(ex.Message & vbCrLf & ex.StackTrace)
         End Try
 
 
@@ -68,7 +68,7 @@ Partial Public Class Form1
             SettingsLoader.LoadProducts()
         Catch ex As Exception
 
-            AppHelpers.msgbox(ex.Message.ToString & vbCrLf & ex.StackTrace.ToString)
+            AppHelpers.msgbox(ex.Message & vbCrLf & ex.StackTrace)
         End Try
 
     End Sub
@@ -95,7 +95,7 @@ Partial Public Class Form1
 
         Catch ex As Exception
 
-            AppHelpers.msgbox(ex.Message.ToString & vbCrLf & ex.StackTrace.ToString)
+            AppHelpers.msgbox(ex.Message & vbCrLf & ex.StackTrace)
         End Try
 
     End Sub
@@ -149,7 +149,7 @@ Partial Public Class Form1
 
         Catch ex As Exception
 
-            AppHelpers.msgbox(ex.Message.ToString & vbCrLf & ex.StackTrace.ToString)
+            AppHelpers.msgbox(ex.Message & vbCrLf & ex.StackTrace)
         End Try
 
     End Sub
@@ -168,7 +168,7 @@ Partial Public Class Form1
             SettingsLoader.LoadProducts()
         Catch ex As Exception
 
-            AppHelpers.msgbox(ex.Message.ToString & vbCrLf & ex.StackTrace.ToString)
+            AppHelpers.msgbox(ex.Message & vbCrLf & ex.StackTrace)
         End Try
 
     End Sub
@@ -189,7 +189,7 @@ Partial Public Class Form1
             SettingsLoader.LoadProducts()
         Catch ex As Exception
 
-            AppHelpers.msgbox(ex.Message.ToString & vbCrLf & ex.StackTrace.ToString)
+            AppHelpers.msgbox(ex.Message & vbCrLf & ex.StackTrace)
         End Try
 
 
@@ -221,7 +221,7 @@ Partial Public Class Form1
 
         Catch ex As Exception
 
-            AppHelpers.msgbox(ex.Message.ToString & vbCrLf & ex.StackTrace.ToString)
+            AppHelpers.msgbox(ex.Message & vbCrLf & ex.StackTrace)
         End Try
 
     End Sub
@@ -422,7 +422,7 @@ Partial Public Class Form1
 
 
         Catch ex As Exception
-            AppHelpers.msgbox(ex.Message.ToString & vbCrLf & ex.StackTrace.ToString)
+            AppHelpers.msgbox(ex.Message & vbCrLf & ex.StackTrace)
         End Try
     End Sub
 
@@ -449,7 +449,7 @@ Partial Public Class Form1
 
         Catch ex As Exception
 
-            AppHelpers.msgbox(ex.Message.ToString & vbCrLf & ex.StackTrace.ToString)
+            AppHelpers.msgbox(ex.Message & vbCrLf & ex.StackTrace)
         End Try
     End Sub
 
@@ -476,7 +476,7 @@ Partial Public Class Form1
 
         Catch ex As Exception
 
-            AppHelpers.msgbox(ex.Message.ToString & vbCrLf & ex.StackTrace.ToString)
+            AppHelpers.msgbox(ex.Message & vbCrLf & ex.StackTrace)
         End Try
 
     End Sub
@@ -514,7 +514,7 @@ Partial Public Class Form1
 
         Catch ex As Exception
 
-            AppHelpers.msgbox(ex.Message.ToString & vbCrLf & ex.StackTrace.ToString)
+            AppHelpers.msgbox(ex.Message & vbCrLf & ex.StackTrace)
         End Try
 
     End Sub
@@ -539,7 +539,7 @@ Partial Public Class Form1
         Catch ex As Exception
 
 
-            AppHelpers.msgbox(ex.Message.ToString & vbCrLf & ex.StackTrace.ToString)
+            AppHelpers.msgbox(ex.Message & vbCrLf & ex.StackTrace)
         End Try
 
 
@@ -564,7 +564,7 @@ Partial Public Class Form1
             End If
         Catch ex As Exception
 
-            AppHelpers.msgbox(ex.Message.ToString & vbCrLf & ex.StackTrace.ToString)
+            AppHelpers.msgbox(ex.Message & vbCrLf & ex.StackTrace)
         End Try
 
     End Sub

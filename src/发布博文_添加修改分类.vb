@@ -123,7 +123,7 @@ Public Class 发布博文_添加修改分类
                 ' of them can be its parent.
                 If 是否修改 And CInt(dr(ii)("id")) = Me.分类id Then Continue For
                 Me.ComboBox1所属分类.Items.Add(New AppSettings.AppHelpers.CategoryItem(dr(ii)("分类名称").ToString(), dr(ii)("id").ToString()))
-                添加分类到下拉列表(CInt(dr(ii)("id").ToString()), CInt(dr(ii)("所属id").ToString()), 0, dt)
+                添加分类到下拉列表(CInt(dr(ii)("id")), CInt(dr(ii)("所属id")), 0, dt)
                 子类名称累加 = 0
             Next
             If Me.分类id = 0 Then
@@ -179,7 +179,7 @@ Public Class 发布博文_添加修改分类
                 For ii = 0 To dr.Length - 1
                     If 是否修改 And CInt(dr(ii)("id")) = Me.分类id Then Continue For
                     Me.ComboBox1所属分类.Items.Add(New AppSettings.AppHelpers.CategoryItem(缩进 + "---" + dr(ii)("分类名称").ToString(), dr(ii)("id").ToString()))
-                    添加分类到下拉列表(CInt(dr(ii)("id").ToString()), CInt(dr(ii)("所属id")), 子分类 + 1, 分类dt)
+                    添加分类到下拉列表(CInt(dr(ii)("id")), CInt(dr(ii)("所属id")), 子分类 + 1, 分类dt)
                 Next
             End If
         Catch ex As Exception

@@ -57,7 +57,7 @@ Public Class 添加博文
                 ' to the new postlist row. MySqlConnector binds parameters by name, so each
                 ' AddWithValue call names its placeholder.
                 Using conn As New MySqlConnector.MySqlConnection '新建连接
-                    conn.ConnectionString = DatabaseHelper.DBConstr() '连接字符串
+                    conn.ConnectionString = DatabaseHelper.ConnectionString() '连接字符串
                     conn.Open() '打开连接
                     Dim cmd As New MySqlConnector.MySqlCommand("insert into postinfo(infoid,neirong) values(@infoid,@neirong)", conn)
                     cmd.Parameters.AddWithValue("@infoid", infoid) '博文id
@@ -84,7 +84,7 @@ Public Class 添加博文
                 Dim UpdateArclistSql As String = ("update postlist set biaoqian='" & CType(ComboBox1分类.SelectedItem, AppHelpers.CategoryItem).ZhuanhuanLeimuID() & "',biaoti='" & TextBox1标题.Text.Trim().Replace("'", "''") & "',tag='" & TextBox2tag.Text.Trim().Replace("'", "''") & "',diaoyongguanjianzi='" & TextBox1调用关键字.Text.Trim().Replace("'", "''") & "' where postid=" & 博文id)
                 DatabaseHelper.ExecuteSql(UpdateArclistSql) '执行sql语句
                 Using conn As New MySqlConnector.MySqlConnection '新建连接
-                    conn.ConnectionString = DatabaseHelper.DBConstr() '连接字符串
+                    conn.ConnectionString = DatabaseHelper.ConnectionString() '连接字符串
                     conn.Open() '打开连接
                     Dim cmd As New MySqlConnector.MySqlCommand("update postinfo set neirong=@neirong where infoid=" & 博文id, conn)
                     cmd.Parameters.AddWithValue("@neirong", AppHelpers.Return_InnerContent(HtmlEditor1.HTML, "<body>", "</body>", 2)) '内容

@@ -12,12 +12,8 @@ Module DatabaseHelper
     ''' </summary>
     Private ReadOnly 连接字符串 As String = Configuration.ConfigurationManager.ConnectionStrings("blog").ConnectionString
 
-    Public Function OleDbConnectionConString() As String
+    Public Function ConnectionString() As String
         Return 连接字符串
-    End Function
-
-    Public Function DBConstr() As String
-        Return OleDbConnectionConString()
     End Function
 
     ''' <summary>
@@ -36,7 +32,7 @@ Module DatabaseHelper
     ''' </summary>
     Public Function GetDataTable(ByVal sql As String, ByVal ParamArray 参数() As Object) As DataTable
         Dim dt As New DataTable
-        Using conn As New MySqlConnection(OleDbConnectionConString()), da As New MySqlDataAdapter(命令(sql, conn, 参数))
+        Using conn As New MySqlConnection(ConnectionString()), da As New MySqlDataAdapter(命令(sql, conn, 参数))
             da.Fill(dt)
         End Using
         Return dt
@@ -74,7 +70,7 @@ Module DatabaseHelper
     ''' Runs one statement and returns the id of the row an insert made (0 for other statements).
     ''' </summary>
     Public Function ExecuteSql(ByVal sql As String, ByVal ParamArray 参数() As Object) As Integer
-        Using conn As New MySqlConnection(OleDbConnectionConString()), cmd As MySqlCommand = 命令(sql, conn, 参数)
+        Using conn As New MySqlConnection(ConnectionString()), cmd As MySqlCommand = 命令(sql, conn, 参数)
             conn.Open()
             cmd.ExecuteNonQuery()
             Return CInt(cmd.LastInsertedId)
@@ -126,7 +122,7 @@ Module DatabaseHelper
     End Function
 
     Public Function ExecuteScalar(ByVal sql As String, ByVal ParamArray 参数() As Object) As Object
-        Using conn As New MySqlConnection(OleDbConnectionConString()), cmd As MySqlCommand = 命令(sql, conn, 参数)
+        Using conn As New MySqlConnection(ConnectionString()), cmd As MySqlCommand = 命令(sql, conn, 参数)
             conn.Open()
             Return cmd.ExecuteScalar()
         End Using
