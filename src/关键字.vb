@@ -30,7 +30,7 @@ Public Class 关键字
                 ' The writer receives the text box itself, not a string, so the box must still
                 ' hold the keyword here; it is cleared only after the write, and the dialog stays
                 ' open for the next entry.
-                AppSettings.AppHelpers.配置文件路径写入("file", TextBox1关键字)
+                AppSettings.AppHelpers.保存关键字("file", TextBox1关键字)
                 TextBox1关键字.Text = ""
             Else
                 ' Edit mode logs and closes without clearing the box.

@@ -127,7 +127,7 @@ Module AppHelpers
     ''' <summary>
     ''' Saves the box's trimmed text as a new row of 关键字, which the keyword grid shows.
     ''' </summary>
-    Public Sub 配置文件路径写入(ByVal 类型 As String, ByVal box As TextBox)
+    Public Sub 保存关键字(ByVal 类型 As String, ByVal box As TextBox)
         DataAccess.DatabaseHelper.Execute("insert into 关键字(名称) values(@名称)", "@名称", box.Text.Trim)
     End Sub
 
