@@ -52,8 +52,8 @@ End Class
 
 Namespace Global.BlogToolUi
 ''' <summary>
-''' These loaders query through DatabaseHelper and write straight into the default 程序设置 form, so
-''' they act on whatever instance My.Forms currently holds.
+''' These loaders query through DatabaseHelper and write straight into the 程序设置 tab of the
+''' default Form1, so they act on whatever instance My.Forms currently holds.
 ''' </summary>
 Module SettingsLoader
     Public Sub LoadStatsCodeSettings()
