@@ -265,8 +265,9 @@ Partial Public Class Form1
 #Region "程序设置"
     Private Sub DataGridView1程序设置_产品管理_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles DataGridView1程序设置_产品管理.RowPostPaint
         Try
-            Dim sb As New SolidBrush(DataGridView1程序设置_产品管理.RowHeadersDefaultCellStyle.ForeColor)
-            e.Graphics.DrawString((e.RowIndex + 1).ToString(System.Globalization.CultureInfo.CurrentUICulture), DataGridView1程序设置_产品管理.DefaultCellStyle.Font, sb, e.RowBounds.Location.X + 20, e.RowBounds.Location.Y + 4)
+            Using sb As New SolidBrush(DataGridView1程序设置_产品管理.RowHeadersDefaultCellStyle.ForeColor)
+                e.Graphics.DrawString((e.RowIndex + 1).ToString(System.Globalization.CultureInfo.CurrentUICulture), DataGridView1程序设置_产品管理.DefaultCellStyle.Font, sb, e.RowBounds.Location.X + 20, e.RowBounds.Location.Y + 4)
+            End Using
         Catch ex As Exception
         End Try
     End Sub
@@ -274,12 +275,7 @@ Partial Public Class Form1
     Private Sub TextBox1程序设置_自定义图片地址_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1程序设置_自定义图片地址.KeyPress
         If e.KeyChar <> ChrW(Keys.Enter) Then Exit Sub
         Try
-            Dim conn As New MySqlConnector.MySqlConnection(DatabaseHelper.ConnectionString())
-            conn.Open()
-            Dim cmd As New MySqlConnector.MySqlCommand("update 最后的 set 自定义图片地址=@自定义图片地址", conn)
-            cmd.Parameters.AddWithValue("@自定义图片地址", TextBox1程序设置_自定义图片地址.Text.Trim)
-            cmd.ExecuteNonQuery()
-            conn.Close()
+            DatabaseHelper.ExecuteSql("update 最后的 set 自定义图片地址=@自定义图片地址", "@自定义图片地址", TextBox1程序设置_自定义图片地址.Text.Trim)
             MsgBox("操作成功")
         Catch ex As Exception
             AppHelpers.LogError(ex.Message & "在Form1.vb中的TextBox1程序设置_自定义图片地址_KeyPress" & ex.StackTrace)
